@@ -135,20 +135,20 @@ namespace AxVIEWPR32Lib {
         /// are internal, they can only be called from inside this assembly.
         /// </summary>
         internal void RaiseOnNewPicture(object sender, _DViewProEvents_NewPictureEvent e) {
-            if ((this.b != null)) {
-                this.b(sender, e);
+            if ((this._DViewProEvents_NewPictureEvent != null)) {
+                this._DViewProEvents_NewPictureEvent(sender, e);
             }
         }
         
         internal void RaiseOnKeyEvent(object sender, _DViewProEvents_KeyEventEvent e) {
-            if ((this.c != null)) {
-                this.c(sender, e);
+            if ((this._DViewProEvents_KeyEventEvent != null)) {
+                this._DViewProEvents_KeyEventEvent(sender, e);
             }
         }
         
         internal void RaiseOnMouseSelect(object sender, _DViewProEvents_MouseSelectEvent e) {
-            if ((this.d != null)) {
-                this.d(sender, e);
+            if ((this._DViewProEvents_MouseSelectEvent != null)) {
+                this._DViewProEvents_MouseSelectEvent(sender, e);
             }
         }
         
@@ -157,140 +157,140 @@ namespace AxVIEWPR32Lib {
         /// UpdateDocument, PrintAbort, NewPrintJob and NewPrintJobAfter share this shape.
         /// </summary>
         internal void RaiseOnScrollChange(object sender, System.EventArgs e) {
-            if ((this.f != null)) {
-                this.f(sender, e);
+            if ((this._DViewProEvents_ScrollChangeEvent != null)) {
+                this._DViewProEvents_ScrollChangeEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewFont(object sender, _DViewProEvents_NewFontEvent e) {
-            if ((this.g != null)) {
-                this.g(sender, e);
+            if ((this._DViewProEvents_NewFontEvent != null)) {
+                this._DViewProEvents_NewFontEvent(sender, e);
             }
         }
         
         internal void RaiseOnDragAndDropMouseUp(object sender, _DViewProEvents_DragAndDropMouseUpEvent e) {
-            if ((this.i != null)) {
-                this.i(sender, e);
+            if ((this._DViewProEvents_DragAndDropMouseUpEvent != null)) {
+                this._DViewProEvents_DragAndDropMouseUpEvent(sender, e);
             }
         }
         
         internal void RaiseOnUpdateDocument(object sender, System.EventArgs e) {
-            if ((this.j != null)) {
-                this.j(sender, e);
+            if ((this._DViewProEvents_UpdateDocumentEvent != null)) {
+                this._DViewProEvents_UpdateDocumentEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewObjectAfter(object sender, _DViewProEvents_NewObjectAfterEvent e) {
-            if ((this.k != null)) {
-                this.k(sender, e);
+            if ((this._DViewProEvents_NewObjectAfterEvent != null)) {
+                this._DViewProEvents_NewObjectAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewObject(object sender, _DViewProEvents_NewObjectEvent e) {
-            if ((this.l != null)) {
-                this.l(sender, e);
+            if ((this._DViewProEvents_NewObjectEvent != null)) {
+                this._DViewProEvents_NewObjectEvent(sender, e);
             }
         }
         
         internal void RaiseOnPrintDialogAfter(object sender, _DViewProEvents_PrintDialogAfterEvent e) {
-            if ((this.m != null)) {
-                this.m(sender, e);
+            if ((this._DViewProEvents_PrintDialogAfterEvent != null)) {
+                this._DViewProEvents_PrintDialogAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnPrintAbort(object sender, System.EventArgs e) {
-            if ((this.n != null)) {
-                this.n(sender, e);
+            if ((this._DViewProEvents_PrintAbortEvent != null)) {
+                this._DViewProEvents_PrintAbortEvent(sender, e);
             }
         }
         
         internal void RaiseOnObjectPositionAfter(object sender, _DViewProEvents_ObjectPositionAfterEvent e) {
-            if ((this.o != null)) {
-                this.o(sender, e);
+            if ((this._DViewProEvents_ObjectPositionAfterEvent != null)) {
+                this._DViewProEvents_ObjectPositionAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnScriptMessage(object sender, _DViewProEvents_ScriptMessageEvent e) {
-            if ((this.p != null)) {
-                this.p(sender, e);
+            if ((this._DViewProEvents_ScriptMessageEvent != null)) {
+                this._DViewProEvents_ScriptMessageEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewTableCellRTF(object sender, _DViewProEvents_NewTableCellRTFEvent e) {
-            if ((this.q != null)) {
-                this.q(sender, e);
+            if ((this._DViewProEvents_NewTableCellRTFEvent != null)) {
+                this._DViewProEvents_NewTableCellRTFEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewLineRTF(object sender, _DViewProEvents_NewLineRTFEvent e) {
-            if ((this.r != null)) {
-                this.r(sender, e);
+            if ((this._DViewProEvents_NewLineRTFEvent != null)) {
+                this._DViewProEvents_NewLineRTFEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPageAfter(object sender, _DViewProEvents_NewPageAfterEvent e) {
-            if ((this.s != null)) {
-                this.s(sender, e);
+            if ((this._DViewProEvents_NewPageAfterEvent != null)) {
+                this._DViewProEvents_NewPageAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPageBefore(object sender, _DViewProEvents_NewPageBeforeEvent e) {
-            if ((this.t != null)) {
-                this.t(sender, e);
+            if ((this._DViewProEvents_NewPageBeforeEvent != null)) {
+                this._DViewProEvents_NewPageBeforeEvent(sender, e);
             }
         }
         
         internal void RaiseOnMouseEvent(object sender, _DViewProEvents_MouseEventEvent e) {
-            if ((this.u != null)) {
-                this.u(sender, e);
+            if ((this._DViewProEvents_MouseEventEvent != null)) {
+                this._DViewProEvents_MouseEventEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPrintPageAfter(object sender, _DViewProEvents_NewPrintPageAfterEvent e) {
-            if ((this.v != null)) {
-                this.v(sender, e);
+            if ((this._DViewProEvents_NewPrintPageAfterEvent != null)) {
+                this._DViewProEvents_NewPrintPageAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPrintPage(object sender, _DViewProEvents_NewPrintPageEvent e) {
-            if ((this.z != null)) {
-                this.z(sender, e);
+            if ((this._DViewProEvents_NewPrintPageEvent != null)) {
+                this._DViewProEvents_NewPrintPageEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPrintJobAfter(object sender, System.EventArgs e) {
-            if ((this.aa != null)) {
-                this.aa(sender, e);
+            if ((this._DViewProEvents_NewPrintJobAfterEvent != null)) {
+                this._DViewProEvents_NewPrintJobAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPrintJob(object sender, System.EventArgs e) {
-            if ((this.ab != null)) {
-                this.ab(sender, e);
+            if ((this._DViewProEvents_NewPrintJobEvent != null)) {
+                this._DViewProEvents_NewPrintJobEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewPolyPoint(object sender, _DViewProEvents_NewPolyPointEvent e) {
-            if ((this.ac != null)) {
-                this.ac(sender, e);
+            if ((this._DViewProEvents_NewPolyPointEvent != null)) {
+                this._DViewProEvents_NewPolyPointEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewTableCell(object sender, _DViewProEvents_NewTableCellEvent e) {
-            if ((this.ad != null)) {
-                this.ad(sender, e);
+            if ((this._DViewProEvents_NewTableCellEvent != null)) {
+                this._DViewProEvents_NewTableCellEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewTableCellAfter(object sender, _DViewProEvents_NewTableCellAfterEvent e) {
-            if ((this.ae != null)) {
-                this.ae(sender, e);
+            if ((this._DViewProEvents_NewTableCellAfterEvent != null)) {
+                this._DViewProEvents_NewTableCellAfterEvent(sender, e);
             }
         }
         
         internal void RaiseOnNewParagraphLine(object sender, _DViewProEvents_NewParagraphLineEvent e) {
-            if ((this.af != null)) {
-                this.af(sender, e);
+            if ((this._DViewProEvents_NewParagraphLineEvent != null)) {
+                this._DViewProEvents_NewParagraphLineEvent(sender, e);
             }
         }
         
@@ -299,8 +299,8 @@ namespace AxVIEWPR32Lib {
         /// attached this method just returns and the error goes unseen.
         /// </summary>
         internal void RaiseOnError(object sender, _DViewProEvents_ErrorEvent e) {
-            if ((this.ag != null)) {
-                this.ag(sender, e);
+            if ((this._DViewProEvents_ErrorEvent != null)) {
+                this._DViewProEvents_ErrorEvent(sender, e);
             }
         }
     }

@@ -22,12 +22,12 @@ namespace AxVIEWPR32Lib
             // itself. Every event add and remove in this class therefore shares one lock. Any
             // other code that locks on this control will contend with them.
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { b += value; }
+            add { _DViewProEvents_NewPictureEvent += value; }
             // Remove has to take the same lock as add. If either accessor of the pair lost the
             // attribute, a concurrent add and remove could both read the same old delegate, and
             // one of the two changes would be lost.
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { b -= value; }
+            remove { _DViewProEvents_NewPictureEvent -= value; }
         }
 
         /// <summary>
@@ -38,12 +38,12 @@ namespace AxVIEWPR32Lib
             // Combining delegates builds a new invocation list and leaves the old one untouched.
             // Code that copied the list before this add keeps calling the earlier set of handlers.
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { c += value; }
+            add { _DViewProEvents_KeyEventEvent += value; }
             // Removing a handler that was never added leaves the invocation list unchanged and
             // does not throw. If the same handler was added twice, one remove takes off only its
             // last occurrence, so it still runs once.
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { c -= value; }
+            remove { _DViewProEvents_KeyEventEvent -= value; }
         }
 
         /// <summary>
@@ -52,9 +52,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_MouseSelectEventHandler MouseSelect
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { d += value; }
+            add { _DViewProEvents_MouseSelectEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { d -= value; }
+            remove { _DViewProEvents_MouseSelectEvent -= value; }
         }
 
         /// <summary>
@@ -66,9 +66,9 @@ namespace AxVIEWPR32Lib
             // plain EventHandler type. Their handlers receive only a sender and an EventArgs, with
             // no event-specific data.
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { f += value; }
+            add { _DViewProEvents_ScrollChangeEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { f -= value; }
+            remove { _DViewProEvents_ScrollChangeEvent -= value; }
         }
 
         /// <summary>
@@ -77,9 +77,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewFontEventHandler NewFont
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { g += value; }
+            add { _DViewProEvents_NewFontEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { g -= value; }
+            remove { _DViewProEvents_NewFontEvent -= value; }
         }
 
         /// <summary>
@@ -88,9 +88,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_DragAndDropMouseUpEventHandler DragAndDropMouseUp
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { i += value; }
+            add { _DViewProEvents_DragAndDropMouseUpEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { i -= value; }
+            remove { _DViewProEvents_DragAndDropMouseUpEvent -= value; }
         }
 
         /// <summary>
@@ -99,9 +99,9 @@ namespace AxVIEWPR32Lib
         public event System.EventHandler UpdateDocument
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { j += value; }
+            add { _DViewProEvents_UpdateDocumentEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { j -= value; }
+            remove { _DViewProEvents_UpdateDocumentEvent -= value; }
         }
 
         /// <summary>
@@ -110,9 +110,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewObjectAfterEventHandler NewObjectAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { k += value; }
+            add { _DViewProEvents_NewObjectAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { k -= value; }
+            remove { _DViewProEvents_NewObjectAfterEvent -= value; }
         }
 
         /// <summary>
@@ -121,9 +121,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewObjectEventHandler NewObject
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { l += value; }
+            add { _DViewProEvents_NewObjectEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { l -= value; }
+            remove { _DViewProEvents_NewObjectEvent -= value; }
         }
 
         /// <summary>
@@ -132,9 +132,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_PrintDialogAfterEventHandler PrintDialogAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { m += value; }
+            add { _DViewProEvents_PrintDialogAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { m -= value; }
+            remove { _DViewProEvents_PrintDialogAfterEvent -= value; }
         }
 
         /// <summary>
@@ -143,9 +143,9 @@ namespace AxVIEWPR32Lib
         public event System.EventHandler PrintAbort
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { n += value; }
+            add { _DViewProEvents_PrintAbortEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { n -= value; }
+            remove { _DViewProEvents_PrintAbortEvent -= value; }
         }
 
         /// <summary>
@@ -154,9 +154,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_ObjectPositionAfterEventHandler ObjectPositionAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { o += value; }
+            add { _DViewProEvents_ObjectPositionAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { o -= value; }
+            remove { _DViewProEvents_ObjectPositionAfterEvent -= value; }
         }
 
         /// <summary>
@@ -165,9 +165,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_ScriptMessageEventHandler ScriptMessage
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { p += value; }
+            add { _DViewProEvents_ScriptMessageEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { p -= value; }
+            remove { _DViewProEvents_ScriptMessageEvent -= value; }
         }
 
         /// <summary>
@@ -176,9 +176,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewTableCellRTFEventHandler NewTableCellRTF
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { q += value; }
+            add { _DViewProEvents_NewTableCellRTFEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { q -= value; }
+            remove { _DViewProEvents_NewTableCellRTFEvent -= value; }
         }
 
         /// <summary>
@@ -187,9 +187,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewLineRTFEventHandler NewLineRTF
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { r += value; }
+            add { _DViewProEvents_NewLineRTFEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { r -= value; }
+            remove { _DViewProEvents_NewLineRTFEvent -= value; }
         }
 
         /// <summary>
@@ -198,9 +198,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewPageAfterEventHandler NewPageAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { s += value; }
+            add { _DViewProEvents_NewPageAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { s -= value; }
+            remove { _DViewProEvents_NewPageAfterEvent -= value; }
         }
 
         /// <summary>
@@ -209,9 +209,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewPageBeforeEventHandler NewPageBefore
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { t += value; }
+            add { _DViewProEvents_NewPageBeforeEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { t -= value; }
+            remove { _DViewProEvents_NewPageBeforeEvent -= value; }
         }
 
         /// <summary>
@@ -220,9 +220,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_MouseEventEventHandler MouseEvent
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { u += value; }
+            add { _DViewProEvents_MouseEventEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { u -= value; }
+            remove { _DViewProEvents_MouseEventEvent -= value; }
         }
 
         /// <summary>
@@ -231,9 +231,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewPrintPageAfterEventHandler NewPrintPageAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { v += value; }
+            add { _DViewProEvents_NewPrintPageAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { v -= value; }
+            remove { _DViewProEvents_NewPrintPageAfterEvent -= value; }
         }
 
         /// <summary>
@@ -242,9 +242,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewPrintPageEventHandler NewPrintPage
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { z += value; }
+            add { _DViewProEvents_NewPrintPageEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { z -= value; }
+            remove { _DViewProEvents_NewPrintPageEvent -= value; }
         }
 
         /// <summary>
@@ -253,9 +253,9 @@ namespace AxVIEWPR32Lib
         public event System.EventHandler NewPrintJobAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { aa += value; }
+            add { _DViewProEvents_NewPrintJobAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { aa -= value; }
+            remove { _DViewProEvents_NewPrintJobAfterEvent -= value; }
         }
 
         /// <summary>
@@ -264,9 +264,9 @@ namespace AxVIEWPR32Lib
         public event System.EventHandler NewPrintJob
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { ab += value; }
+            add { _DViewProEvents_NewPrintJobEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { ab -= value; }
+            remove { _DViewProEvents_NewPrintJobEvent -= value; }
         }
 
         /// <summary>
@@ -275,9 +275,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewPolyPointEventHandler NewPolyPoint
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { ac += value; }
+            add { _DViewProEvents_NewPolyPointEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { ac -= value; }
+            remove { _DViewProEvents_NewPolyPointEvent -= value; }
         }
 
         /// <summary>
@@ -286,9 +286,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewTableCellEventHandler NewTableCell
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { ad += value; }
+            add { _DViewProEvents_NewTableCellEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { ad -= value; }
+            remove { _DViewProEvents_NewTableCellEvent -= value; }
         }
 
         /// <summary>
@@ -297,9 +297,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewTableCellAfterEventHandler NewTableCellAfter
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { ae += value; }
+            add { _DViewProEvents_NewTableCellAfterEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { ae -= value; }
+            remove { _DViewProEvents_NewTableCellAfterEvent -= value; }
         }
 
         /// <summary>
@@ -308,9 +308,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_NewParagraphLineEventHandler NewParagraphLine
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { af += value; }
+            add { _DViewProEvents_NewParagraphLineEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { af -= value; }
+            remove { _DViewProEvents_NewParagraphLineEvent -= value; }
         }
 
         /// <summary>
@@ -319,9 +319,9 @@ namespace AxVIEWPR32Lib
         public event _DViewProEvents_ErrorEventHandler Error
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
-            add { ag += value; }
+            add { _DViewProEvents_ErrorEvent += value; }
             [MethodImpl(MethodImplOptions.Synchronized)]
-            remove { ag -= value; }
+            remove { _DViewProEvents_ErrorEvent -= value; }
         }
 	
 		/// <summary>

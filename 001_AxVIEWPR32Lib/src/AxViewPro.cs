@@ -947,6 +947,461 @@ namespace AxVIEWPR32Lib
 			}
 		}
 		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(27)]
+		public virtual string ObjectPath
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectPath", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.ObjectPath;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectPath", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.ObjectPath = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(28)]
+		public virtual bool ObjectEdit
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectEdit", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.ObjectEdit;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectEdit", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.ObjectEdit = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(29)]
+		public virtual short PageAdvance
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageAdvance", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.PageAdvance;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageAdvance", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.PageAdvance = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(30)]
+		public virtual bool KeepAspect
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("KeepAspect", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.KeepAspect;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("KeepAspect", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.KeepAspect = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(31)]
+		public virtual bool MouseZoom
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseZoom", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.MouseZoom;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseZoom", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.MouseZoom = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(32)]
+		public virtual bool MouseScroll
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseScroll", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.MouseScroll;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseScroll", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.MouseScroll = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[ComAliasName("System.UInt32")]
+		[DispId(33)]
+		public virtual System.Drawing.Color EditBoxColor
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EditBoxColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return System.Windows.Forms.AxHost.GetColorFromOleColor(ocx.EditBoxColor);
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EditBoxColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.EditBoxColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value);
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[ComAliasName("System.UInt32")]
+		[DispId(34)]
+		public virtual System.Drawing.Color ObjectBorderColor
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectBorderColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return System.Windows.Forms.AxHost.GetColorFromOleColor(ocx.ObjectBorderColor);
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectBorderColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.ObjectBorderColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value);
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[ComAliasName("System.UInt32")]
+		[DispId(35)]
+		public virtual System.Drawing.Color ObjectBKColor
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectBKColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return System.Windows.Forms.AxHost.GetColorFromOleColor(ocx.ObjectBKColor);
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectBKColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.ObjectBKColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value);
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(36)]
+		public virtual string FilePath
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FilePath", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.FilePath;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FilePath", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.FilePath = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(37)]
+		public virtual short ObjectPageIndex
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectPageIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.ObjectPageIndex;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ObjectPageIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.ObjectPageIndex = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(38)]
+		public virtual int X
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("X", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.X;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("X", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.X = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(39)]
+		public virtual int Y
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Y", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.Y;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Y", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.Y = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(40)]
+		public virtual VIEWPR32Lib.enumPrintDialog PrintDialog
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.PrintDialog;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.PrintDialog = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(41)]
+		public virtual string String
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.String;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.String = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(42)]
+		public virtual string TableFormat
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TableFormat", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.TableFormat;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TableFormat", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.TableFormat = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(43)]
+		public virtual string String2
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String2", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.String2;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String2", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.String2 = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(44)]
+		public virtual string String3
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String3", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.String3;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("String3", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.String3 = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(45)]
+		public virtual int PageWidth
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.PageWidth;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.PageWidth = value;
+			}
+		}
+		
+		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+		[DispId(46)]
+		public virtual int PageHeight
+		{
+			get
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				}
+				return ocx.PageHeight;
+			}
+			set
+			{
+				if ((ocx == null))
+				{
+					throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				}
+				ocx.PageHeight = value;
+			}
+		}
+		
+		/// <summary>
+		/// The Data of the object that ObjectPath ("file;objectName") names.
+		/// </summary>
+		public virtual string GetObject()
+		{
+			if ((ocx == null))
+			{
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetObject", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			return ocx.GetObject();
+		}
+		
 		/// <summary>
 		/// Backing delegates for the control's events, one field per event. A null field means no
 		/// handler is subscribed.
@@ -961,13 +1416,13 @@ namespace AxVIEWPR32Lib
 		/// Events without arguments use plain System.EventHandler in place of a generated handler
 		/// type.
 		/// </summary>
-		private System.EventHandler _DViewProEvents_VisibleChangeEvent;
+		private System.EventHandler _DViewProEvents_ScrollChangeEvent;
 		
 		private _DViewProEvents_NewFontEventHandler _DViewProEvents_NewFontEvent;
 		
 		private _DViewProEvents_DragAndDropMouseUpEventHandler _DViewProEvents_DragAndDropMouseUpEvent;
 		
-		private System.EventHandler _DViewProEvents_OnDragEvent;
+		private System.EventHandler _DViewProEvents_UpdateDocumentEvent;
 		
 		private _DViewProEvents_NewObjectAfterEventHandler _DViewProEvents_NewObjectAfterEvent;
 		
@@ -975,7 +1430,7 @@ namespace AxVIEWPR32Lib
 		
 		private _DViewProEvents_PrintDialogAfterEventHandler _DViewProEvents_PrintDialogAfterEvent;
 		
-		private System.EventHandler _DViewProEvents_PrintPreviewCloseEvent;
+		private System.EventHandler _DViewProEvents_PrintAbortEvent;
 		
 		private _DViewProEvents_ObjectPositionAfterEventHandler _DViewProEvents_ObjectPositionAfterEvent;
 		
@@ -995,13 +1450,9 @@ namespace AxVIEWPR32Lib
 		
 		private _DViewProEvents_NewPrintPageEventHandler _DViewProEvents_NewPrintPageEvent;
 		
-		/// <summary>
-		/// The spelling matches the event as the control defines it. Renaming it would break the
-		/// link to the control's event.
-		/// </summary>
-		private System.EventHandler _DViewProEvents_InitComplettedEvent;
+		private System.EventHandler _DViewProEvents_NewPrintJobAfterEvent;
 		
-		private System.EventHandler _DViewProEvents_EnterEvent;
+		private System.EventHandler _DViewProEvents_NewPrintJobEvent;
 		
 		private _DViewProEvents_NewPolyPointEventHandler _DViewProEvents_NewPolyPointEvent;
 		

@@ -107,6 +107,11 @@ Friend Class frmDesigner
 		cboZoom_SelectedIndexChanged(cboZoom, New System.EventArgs())
 	End Sub
 	
+	' The program's own folder, without a trailing separator.
+	Public Function GetPath() As String
+		GetPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+	End Function
+	
 	Public Function GetSamplePolyData(ByRef vp As AxVIEWPR32Lib.AxViewPro, ByRef Filename As String, ByRef subAttrib As String) As Object
 		On Error Resume Next
 		Dim sYellow As String
@@ -216,7 +221,7 @@ Friend Class frmDesigner
 		ViewPro1.ObjectBorderColor = System.Drawing.ColorTranslator.FromOle(RGB(0, 0, 0))
 		ViewPro1.ObjectBKColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 255))
 		ViewPro1.BackgroundMode = 1
-		ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.PenStyleSolid
+		ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Solid
 		ViewPro1.FillStyle = 0
 		ViewPro1.FilePath = GetPath()
 		ViewPro1.GridHorz = 15
@@ -398,6 +403,25 @@ Friend Class frmDesigner
         mnuEditDeletePage_Click(eventSender, eventArgs)
 	End Sub
 	
+	Public Sub mnuEditDeletePage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		On Error Resume Next
+		Dim i As Short
+		Dim nPage As Short
+		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+		' The page list is rebuilt from the remaining pages, and the page that now holds the
+		' deleted page's number (or the last one) is shown.
+		nPage = ViewPro1.ObjectPageIndex
+		ViewPro1.RemoveObjectPage(nPage)
+		cboPage.Items.Clear()
+		For i = 1 To ViewPro1.GetObjectPageCount()
+			cboPage.Items.Add("" & i)
+		Next 
+		If cboPage.Items.Count = 0 Then cboPage.Items.Add("1")
+		If nPage > cboPage.Items.Count Then nPage = cboPage.Items.Count
+		cboPage.SelectedIndex = nPage - 1
+		Cursor.Current = System.Windows.Forms.Cursors.Default
+	End Sub
+	
 	Public Sub mnuEditFront_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEditFront.Popup
         mnuEditFront_Click(eventSender, eventArgs)
 	End Sub
@@ -481,8 +505,43 @@ Friend Class frmDesigner
         mnuFileNew_Click(eventSender, eventArgs)
 	End Sub
 	
+	Public Sub mnuFileNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		On Error Resume Next
+		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+		ViewPro1.RemoveAllPageObjects()
+		Initialize()
+		Cursor.Current = System.Windows.Forms.Cursors.Default
+	End Sub
+	
 	Public Sub mnuFileOpen_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Popup
         mnuFileOpen_Click(eventSender, eventArgs)
+	End Sub
+	
+	Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		On Error Resume Next
+		Dim F As String
+		Dim fFilter As String
+		Dim i As Short
+		
+		fFilter = ""
+		fFilter = fFilter & "VPA Object Document Files (*.vpd) | *.vpd;"
+		fFilter = fFilter & "|All Files (*.*)|*.*;"
+		fFilter = fFilter & "||"
+		If ViewPro1.ShowFileDialog(-1, EXT_OBJECT_DOC, "", fFilter) = 0 Then Exit Sub
+		System.Windows.Forms.Application.DoEvents()
+		F = ViewPro1.String
+		
+		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+		ViewPro1.LoadObjectDocument(F)
+		ReportFile = F
+		Me.Text = PROGRAM_NAME & " - [" & F & "]"
+		cboPage.Items.Clear()
+		For i = 1 To ViewPro1.GetObjectPageCount()
+			cboPage.Items.Add("" & i)
+		Next 
+		If cboPage.Items.Count = 0 Then cboPage.Items.Add("1")
+		cboPage.SelectedIndex = 0
+		Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	
 	Public Sub mnuFilePrint_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFilePrint.Popup
@@ -505,13 +564,13 @@ Friend Class frmDesigner
 			ViewPro1.ObjectPageIndex = i
 			ViewPro1.DrawCurrentPageObjects()
 			If ShowGrid Then
-				ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.PenStyleDot
-				ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.PenStyleSolid
+				ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Dot
+				ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Solid
 			End If
 		Next 
 		ViewPro1.EndDoc()
 		Cursor.Current = System.Windows.Forms.Cursors.Default
-		ViewPro1.PrintDialog = VIEWPR32Lib.enumPrintDialog.ViewProShow
+		ViewPro1.PrintDialog = VIEWPR32Lib.enumPrintDialog.PrintDlgSetup
 		ViewPro1.PrintPages(1, ViewPro1.TotalPages)
 		
 		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -823,9 +882,9 @@ Friend Class frmDesigner
 		ViewPro1.StartDoc()
 		ViewPro1.DrawCurrentPageObjects()
 		If ShowGrid Then
-			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.PenStyleDot
+			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Dot
 			ViewPro1.DrawBoundGrid(1)
-			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.PenStyleSolid
+			ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Solid
 		End If
 		ViewPro1.EndDoc()
 		ViewPro1.Preview()

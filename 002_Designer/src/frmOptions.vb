@@ -24,11 +24,11 @@ Friend Class frmOptions
 			' If neither button is checked, Orientation keeps its old value. Load always checks
 			' one.
 			If optOrientation(0).Checked Then
-				.Orientation = VIEWPR32Lib.enumOrientation.vipOrientPortrait
+				.Orientation = VIEWPR32Lib.enumOrientation.Portrait
 			End If
 			
 			If optOrientation(1).Checked Then
-				.Orientation = VIEWPR32Lib.enumOrientation.vipOrientLandscape
+				.Orientation = VIEWPR32Lib.enumOrientation.Landscape
 			End If
 			
 			' List index is zero-based and PageSize one-based, so index 8 (A4) sends PageSize 9.
@@ -54,7 +54,7 @@ Friend Class frmOptions
 		
 		' Set form controls to view props.
 		With frmDesigner.DefInstance.ViewPro1
-			If .Orientation = VIEWPR32Lib.enumOrientation.vipOrientPortrait Then
+			If .Orientation = VIEWPR32Lib.enumOrientation.Portrait Then
 				optOrientation(0).Checked = True
 			Else
 				optOrientation(1).Checked = True
@@ -69,7 +69,7 @@ Friend Class frmOptions
 			txtPageWidth.Text = CStr(.PageWidth)
 			txtPageHeight.Text = CStr(.PageHeight)
 			
-			If .PageSize <> VIEWPR32Lib.enumPageSize.vipPageCustomSize Then
+			If .PageSize <> VIEWPR32Lib.enumPageSize.PaperCustomSize Then
 				txtPageWidth.Visible = False
 				txtPageHeight.Visible = False
 				lblPageWidth.Visible = False

@@ -824,5 +824,186 @@ namespace VIEWPR32Lib
 		[DispId(-552)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		void AboutBox();
+		
+		/// <summary>
+		/// What the Designer reads and sets besides, from the unused DispIds 27 on.
+		/// </summary>
+		[DispId(27)]
+		string ObjectPath { get; set; }
+		[DispId(28)]
+		bool ObjectEdit { get; set; }
+		[DispId(29)]
+		short PageAdvance { get; set; }
+		[DispId(30)]
+		bool KeepAspect { get; set; }
+		[DispId(31)]
+		bool MouseZoom { get; set; }
+		[DispId(32)]
+		bool MouseScroll { get; set; }
+		[DispId(33)]
+		uint EditBoxColor { get; set; }
+		[DispId(34)]
+		uint ObjectBorderColor { get; set; }
+		[DispId(35)]
+		uint ObjectBKColor { get; set; }
+		[DispId(36)]
+		string FilePath { get; set; }
+		[DispId(37)]
+		short ObjectPageIndex { get; set; }
+		[DispId(38)]
+		int X { get; set; }
+		[DispId(39)]
+		int Y { get; set; }
+		[DispId(40)]
+		enumPrintDialog PrintDialog { get; set; }
+		[DispId(41)]
+		string String { get; set; }
+		[DispId(42)]
+		string TableFormat { get; set; }
+		[DispId(43)]
+		string String2 { get; set; }
+		[DispId(44)]
+		string String3 { get; set; }
+		[DispId(45)]
+		int PageWidth { get; set; }
+		[DispId(46)]
+		int PageHeight { get; set; }
+		[DispId(47)]
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+		[return: MarshalAs(UnmanagedType.BStr)]
+		string GetObject();
+		
+		/// <summary>
+		/// The properties AxViewPro forwards, by the wrappers' DispIds: OLE colours as uint, the picture
+		/// as stdole.StdPicture.
+		/// </summary>
+		[DispId(-513)]
+		uint ForeColor { get; set; }
+		[DispId(-501)]
+		uint BackColor { get; set; }
+		[DispId(1)]
+		enumPageSize PageSize { get; set; }
+		[DispId(2)]
+		int ChangeHorz { get; set; }
+		[DispId(3)]
+		int ChangeVert { get; set; }
+		[DispId(4)]
+		enumAction Action { get; set; }
+		[DispId(5)]
+		int PenWidth { get; set; }
+		[DispId(6)]
+		int MarginLeft { get; set; }
+		[DispId(7)]
+		int MarginTop { get; set; }
+		[DispId(8)]
+		int MarginRight { get; set; }
+		[DispId(9)]
+		int MarginBottom { get; set; }
+		[DispId(10)]
+		int GridCellWidth { get; set; }
+		[DispId(11)]
+		int GridCellHeight { get; set; }
+		[DispId(12)]
+		enumPenStyle PenStyle { get; set; }
+		[DispId(13)]
+		enumFillStyle FillStyle { get; set; }
+		[DispId(14)]
+		enumBackgroundMode BackgroundMode { get; set; }
+		[DispId(15)]
+		short TextAngle { get; set; }
+		[DispId(16)]
+		int ObjectWidth { get; set; }
+		[DispId(17)]
+		int ObjectHeight { get; set; }
+		[DispId(18)]
+		float ScaleObjectHorz { get; set; }
+		[DispId(19)]
+		float ScaleObjectVert { get; set; }
+		[DispId(20)]
+		enumObjectBorderStyle ObjectBorderStyle { get; set; }
+		[DispId(84)]
+		string ObjectFontName { get; set; }
+		[DispId(85)]
+		string TableAttribute { get; set; }
+		[DispId(86)]
+		string TableRow { get; set; }
+		[DispId(87)]
+		string TableRowRTF { get; set; }
+		[DispId(88)]
+		string CalcTableRow { get; set; }
+		[DispId(89)]
+		string CalcTableRowRTF { get; set; }
+		[DispId(90)]
+		float ObjectAdjustVert { get; set; }
+		[DispId(91)]
+		uint AmbientColor { get; set; }
+		[DispId(92)]
+		stdole.StdPicture Picture { get; set; }
+		[DispId(93)]
+		short Zoom { get; set; }
+		[DispId(94)]
+		short ScaleContentHorz { get; set; }
+		[DispId(95)]
+		short ScaleContentVert { get; set; }
+		[DispId(96)]
+		enumOrientation Orientation { get; set; }
+		[DispId(97)]
+		int MoveContentHorz { get; set; }
+		[DispId(98)]
+		int MoveContentVert { get; set; }
+		[DispId(99)]
+		short CurrentPage { get; set; }
+		[DispId(100)]
+		short TotalPages { get; set; }
+		[DispId(101)]
+		int CurrentX { get; set; }
+		[DispId(102)]
+		int CurrentY { get; set; }
+		[DispId(103)]
+		int TextHeight { get; set; }
+		[DispId(104)]
+		short GridHorz { get; set; }
+		[DispId(105)]
+		short GridVert { get; set; }
+		[DispId(269)]
+		int W { get; set; }
+		[DispId(270)]
+		int H { get; set; }
+		[DispId(271)]
+		int X1 { get; set; }
+		[DispId(272)]
+		int Y1 { get; set; }
+		[DispId(273)]
+		int X2 { get; set; }
+		[DispId(274)]
+		int Y2 { get; set; }
+		[DispId(275)]
+		short ObjectFlip { get; set; }
+		[DispId(276)]
+		int RefX { get; set; }
+		[DispId(277)]
+		int RefY { get; set; }
+		[DispId(278)]
+		int ObjW { get; set; }
+		[DispId(279)]
+		int ObjH { get; set; }
+		[DispId(280)]
+		int ObjX { get; set; }
+		[DispId(281)]
+		int ObjY { get; set; }
+		[DispId(282)]
+		short SubType { get; set; }
+		[DispId(283)]
+		string Tag { get; set; }
+		[DispId(284)]
+		bool DragBorder { get; set; }
+		[DispId(301)]
+		bool ErrorDialogBox { get; set; }
+		[DispId(303)]
+		enumObjectSelect ObjectSelect { get; set; }
+		[DispId(320)]
+		int FontCharset { get; set; }
+		[DispId(321)]
+		bool ObjectRTL { get; set; }
 	}
 }
