@@ -148,7 +148,7 @@ Partial Class frmDesigner
         Me.ViewPro1.Enabled = True
         Me.ViewPro1.Location = New System.Drawing.Point(77, 6)
         Me.ViewPro1.Name = "ViewPro1"
-        Me.ViewPro1.OcxState = CType(resources.GetObject("ViewPro1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.ViewPro1.OcxState = CType(resources.GetObject("ViewPro1.OcxState"), AxVIEWPR32Lib.AxViewPro.State)
         Me.ViewPro1.Size = New System.Drawing.Size(551, 395)
         Me.ViewPro1.TabIndex = 1
         '

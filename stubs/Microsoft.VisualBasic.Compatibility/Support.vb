@@ -29,7 +29,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
 		' The text of a list or combo box item, as the control shows it.
 		Public Function GetItemString(ByVal listControl As ListControl, ByVal index As Integer) As String
-			If index < 0 Then Return ""
 			Dim items As IList = If(TypeOf listControl Is ComboBox, CType(CType(listControl, ComboBox).Items, IList), CType(listControl, ListBox).Items)
 			Return listControl.GetItemText(items(index))
 		End Function

@@ -1,0 +1,243 @@
+// Part of the viewer control stand-in: draws a document page with System.Drawing, in twips, each
+// object as its kind (text in its font and colour, tables as a grid of cells, lines, rectangles,
+// circles, ellipses, filled poly parts, pictures, erasers as blank areas) and the dotted grid.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Drawing.Drawing2D;
+using System.Globalization;
+using System.IO;
+using System.Linq;
+using System.Text.RegularExpressions;
+using VIEWPR32Lib;
+
+namespace ViewerStandIn
+{
+    public static class PageRenderer
+    {
+        /// <summary>The value of Key in an attribute string of "Key=Value" pairs split by ";", or null.</summary>
+        public static string Attribute(string attrib, string key)
+        {
+            foreach (string pair in (attrib ?? "").Split(';'))
+            {
+                int eq = pair.IndexOf('=');
+                if (eq > 0 && string.Equals(pair.Substring(0, eq).Trim(), key, StringComparison.OrdinalIgnoreCase))
+                {
+                    return pair.Substring(eq + 1).Trim().Trim('"');
+                }
+            }
+            return null;
+        }
+
+        /// <summary>A colour written as RGB(r, g, b) or as an OLE colour number.</summary>
+        public static Color ParseColor(string value, Color fallback)
+        {
+            if (value == null)
+            {
+                return fallback;
+            }
+            Match m = Regex.Match(value, @"RGB\s*\(\s*(\d+)\s*,\s*(\d+)\s*,\s*(\d+)\s*\)", RegexOptions.IgnoreCase);
+            if (m.Success)
+            {
+                return Color.FromArgb(int.Parse(m.Groups[1].Value) & 255, int.Parse(m.Groups[2].Value) & 255, int.Parse(m.Groups[3].Value) & 255);
+            }
+            int ole;
+            return int.TryParse(value, out ole) ? ColorTranslator.FromOle(ole) : fallback;
+        }
+
+        public static Rectangle Bounds(PageObject o)
+        {
+            return Rectangle.FromLTRB(Math.Min(o.X, o.X + o.W), Math.Min(o.Y, o.Y + o.H), Math.Max(o.X, o.X + o.W), Math.Max(o.Y, o.Y + o.H));
+        }
+
+        private static Font TextFont(string attrib, bool underline)
+        {
+            float points;
+            if (!float.TryParse(Attribute(attrib, "FontSize"), NumberStyles.Float, CultureInfo.InvariantCulture, out points) || points <= 0)
+            {
+                points = 10;
+            }
+            FontStyle style = Attribute(attrib, "FontBold") is string b && b != "0" && b.Length > 0 ? FontStyle.Bold : FontStyle.Regular;
+            if (underline)
+            {
+                style |= FontStyle.Underline;
+            }
+            string name = Attribute(attrib, "ObjectFontName") ?? FontFamily.GenericSansSerif.Name;
+            // Twenty twips a point.
+            return new Font(name, points * 20, style, GraphicsUnit.Pixel);
+        }
+
+        private static readonly Regex RtfCode = new Regex(@"\\([a-z]+)-?\d* ?", RegexOptions.IgnoreCase);
+
+        private static void DrawText(Graphics g, PageObject o, string text, bool wrap)
+        {
+            string attrib = o.Attrib + ";" + o.AttribAfter;
+            bool underline = RtfCode.Matches(text).Cast<Match>().Any(m => m.Groups[1].Value == "ul");
+            StringFormat format = new StringFormat(wrap ? 0 : StringFormatFlags.NoWrap);
+            if (RtfCode.Matches(text).Cast<Match>().Any(m => m.Groups[1].Value == "qc"))
+            {
+                format.Alignment = StringAlignment.Center;
+            }
+            using (Font font = TextFont(attrib, underline))
+            using (Brush brush = new SolidBrush(ParseColor(Attribute(attrib, "ForeColor"), Color.Black)))
+            {
+                g.DrawString(RtfCode.Replace(text, ""), font, brush, Bounds(o), format);
+            }
+        }
+
+        private static void DrawTable(Graphics g, PageObject o, Pen pen)
+        {
+            string[] rows = o.Data.Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries);
+            int[] widths = o.Fmt.Split('|').Select(w => int.TryParse(w.Trim(), out int n) ? n : 0).ToArray();
+            int rowHeight = rows.Length == 0 ? 0 : Math.Max(o.H / rows.Length, 240);
+            bool border = Attribute(o.Attrib, "ObjectBorderStyle") != "0";
+            for (int r = 0; r < rows.Length; r++)
+            {
+                string[] cells = rows[r].Split('|');
+                int x = o.X;
+                for (int c = 0; c < cells.Length; c++)
+                {
+                    int w = c < widths.Length && widths[c] > 0 ? widths[c] : Inch;
+                    PageObject cell = new PageObject { X = x + 40, Y = o.Y + r * rowHeight + 20, W = w - 80, H = rowHeight - 40, Attrib = o.AttribAfter, AttribAfter = o.Attrib };
+                    DrawText(g, cell, cells[c], false);
+                    if (border)
+                    {
+                        g.DrawRectangle(pen, x, o.Y + r * rowHeight, w, rowHeight);
+                    }
+                    x += w;
+                }
+            }
+        }
+
+        private const int Inch = ViewPro.Inch;
+
+        /// <summary>The points of a poly part: "x,y" pairs split by spaces, in thousandths of the object's box.</summary>
+        public static PointF[] PolyPoints(PageObject o, string part)
+        {
+            return part.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries)
+                .Select(p => p.Split(','))
+                .Where(p => p.Length == 2)
+                .Select(p => new PointF(o.X + o.W * float.Parse(p[0], CultureInfo.InvariantCulture) / 1000, o.Y + o.H * float.Parse(p[1], CultureInfo.InvariantCulture) / 1000))
+                .ToArray();
+        }
+
+        private static Image PictureOf(PageObject o)
+        {
+            if (o.Picture == null && File.Exists(ViewPro.LocalPath(o.Data)))
+            {
+                o.Picture = Image.FromFile(ViewPro.LocalPath(o.Data));
+            }
+            return o.Picture;
+        }
+
+        private static Brush FillOf(string attrib)
+        {
+            string style = Attribute(attrib, "FillStyle");
+            return style == null || style == "0" ? null : new SolidBrush(ParseColor(Attribute(attrib, "FillColor"), Color.Black));
+        }
+
+        public static void DrawObject(Graphics g, PageObject o)
+        {
+            string all = o.Attrib + ";" + o.AttribAfter;
+            using (Pen pen = new Pen(ParseColor(Attribute(all, "ForeColor"), Color.Black), 0))
+            using (Brush fill = FillOf(all))
+            {
+                Rectangle r = Bounds(o);
+                switch (o.Type)
+                {
+                    case 1: case 3: case 4:
+                        DrawText(g, o, o.Data, false);
+                        break;
+                    case 2:
+                        DrawText(g, o, o.Data, true);
+                        break;
+                    case 5: case 6:
+                        DrawTable(g, o, pen);
+                        break;
+                    case 7:
+                        Image image = PictureOf(o);
+                        if (image != null)
+                        {
+                            g.DrawImage(image, r);
+                        }
+                        break;
+                    case 8:
+                        g.DrawLine(pen, o.X, o.Y, o.X + o.W, o.Y + o.H);
+                        break;
+                    case 9: case 12:
+                        if (fill != null) g.FillRectangle(fill, r);
+                        g.DrawRectangle(pen, r);
+                        break;
+                    case 10:
+                        int d = Math.Min(r.Width, r.Height);
+                        if (fill != null) g.FillEllipse(fill, r.X, r.Y, d, d);
+                        g.DrawEllipse(pen, r.X, r.Y, d, d);
+                        break;
+                    case 11:
+                        if (fill != null) g.FillEllipse(fill, r);
+                        g.DrawEllipse(pen, r);
+                        break;
+                    case 15:
+                        g.FillRectangle(Brushes.White, r);
+                        break;
+                    case 16:
+                        string[] parts = o.Data.Split('|');
+                        string[] attribs = o.Fmt.Split('|');
+                        for (int i = 0; i < parts.Length; i++)
+                        {
+                            PointF[] points = PolyPoints(o, parts[i]);
+                            if (points.Length < 3) continue;
+                            using (Brush partFill = FillOf(i < attribs.Length ? attribs[i] : ""))
+                            {
+                                if (partFill != null) g.FillPolygon(partFill, points);
+                            }
+                            g.DrawPolygon(pen, points);
+                        }
+                        break;
+                }
+            }
+        }
+
+        private static DashStyle Dash(enumPenStyle style)
+        {
+            switch (style)
+            {
+                case enumPenStyle.Dash: return DashStyle.Dash;
+                case enumPenStyle.Dot: return DashStyle.Dot;
+                case enumPenStyle.DashDot: return DashStyle.DashDot;
+                case enumPenStyle.DashDotDot: return DashStyle.DashDotDot;
+                default: return DashStyle.Solid;
+            }
+        }
+
+        public static void DrawGrid(Graphics g, GridMark grid)
+        {
+            using (Pen pen = new Pen(Color.Silver, 0) { DashStyle = Dash(grid.PenStyle) })
+            {
+                for (int c = 0; c <= grid.Columns; c++)
+                {
+                    g.DrawLine(pen, grid.Width * c / Math.Max(1, (int)grid.Columns), 0, grid.Width * c / Math.Max(1, (int)grid.Columns), grid.Height);
+                }
+                for (int r = 0; r <= grid.Rows; r++)
+                {
+                    g.DrawLine(pen, 0, grid.Height * r / Math.Max(1, (int)grid.Rows), grid.Width, grid.Height * r / Math.Max(1, (int)grid.Rows));
+                }
+            }
+        }
+
+        public static void Draw(Graphics g, IEnumerable<object> page)
+        {
+            foreach (object item in page)
+            {
+                if (item is GridMark grid)
+                {
+                    DrawGrid(g, grid);
+                }
+                else if (((PageObject)item).Type != 17)
+                {
+                    DrawObject(g, (PageObject)item);
+                }
+            }
+        }
+    }
+}

@@ -1,0 +1,176 @@
+// Part of the viewer control stand-in: its window. It shows the drawn document page on a grey
+// ground at the control's Zoom, marks the selection, and turns mouse and keys on the page into the
+// control's events.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+
+namespace ViewerStandIn
+{
+    public class PageWindow : Panel
+    {
+        private const int Margin = 20;
+        private readonly ViewPro viewer;
+
+        public PageWindow(ViewPro viewer)
+        {
+            this.viewer = viewer;
+            BackColor = Color.Gray;
+            AutoScroll = true;
+            DoubleBuffered = true;
+            TabStop = true;
+        }
+
+        /// <summary>Pixels a twip at the control's Zoom.</summary>
+        internal float Scale
+        {
+            get
+            {
+                using (Graphics g = CreateGraphics())
+                {
+                    return g.DpiX / ViewPro.Inch * viewer.Zoom / 100f;
+                }
+            }
+        }
+
+        internal short FitZoom()
+        {
+            using (Graphics g = CreateGraphics())
+            {
+                float perTwip = g.DpiX / ViewPro.Inch;
+                float fit = Math.Min((ClientSize.Width - 2 * Margin) / (viewer.PageWidth * perTwip),
+                    (ClientSize.Height - 2 * Margin) / (viewer.PageHeight * perTwip));
+                return (short)Math.Max(1, Math.Floor(fit * 100));
+            }
+        }
+
+        internal void UpdateScrollSize()
+        {
+            float scale = Scale;
+            AutoScrollMinSize = new Size((int)(viewer.PageWidth * scale) + 2 * Margin, (int)(viewer.PageHeight * scale) + 2 * Margin);
+        }
+
+        /// <summary>The page's top left corner in window pixels: centred when it fits, else scrolled.</summary>
+        private PointF Origin(float scale)
+        {
+            float w = viewer.PageWidth * scale, h = viewer.PageHeight * scale;
+            return new PointF(w + 2 * Margin < ClientSize.Width ? (ClientSize.Width - w) / 2 : Margin + AutoScrollPosition.X,
+                h + 2 * Margin < ClientSize.Height ? (ClientSize.Height - h) / 2 : Margin + AutoScrollPosition.Y);
+        }
+
+        /// <summary>A window point in page twips.</summary>
+        internal Point ToPage(Point p)
+        {
+            float scale = Scale;
+            PointF o = Origin(scale);
+            return new Point((int)Math.Round((p.X - o.X) / scale), (int)Math.Round((p.Y - o.Y) / scale));
+        }
+
+        private Point pressedAt;
+        private bool dragging;
+
+        /// <summary>The topmost object under a page point, or null.</summary>
+        private PageObject HitTest(Point page)
+        {
+            int slack = (int)(4 / Scale);
+            return viewer.Objects.Reverse().FirstOrDefault(o =>
+            {
+                Rectangle r = PageRenderer.Bounds(o);
+                r.Inflate(slack, slack);
+                return o.Type != 17 && r.Contains(page);
+            });
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            Focus();
+            base.OnMouseDown(e);
+            Point page = ToPage(e.Location);
+            PageObject hit = viewer.ObjectEdit ? HitTest(page) : null;
+            if (viewer.ObjectEdit && e.Button == MouseButtons.Left)
+            {
+                if (hit == null || (ModifierKeys & Keys.Control) == 0 && !viewer.Selection.Contains(hit.Name))
+                {
+                    viewer.SelectObject("");
+                }
+                if (hit != null)
+                {
+                    viewer.SelectObject(hit.Name);
+                }
+                pressedAt = e.Location;
+                dragging = hit != null;
+            }
+            viewer.Raise(s => s.MouseEvent(1, (short)(hit != null ? 1 : 0), page.X, page.Y));
+        }
+
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (!dragging)
+            {
+                return;
+            }
+            dragging = false;
+            Point from = ToPage(pressedAt), to = ToPage(e.Location);
+            if (Math.Abs(e.X - pressedAt.X) + Math.Abs(e.Y - pressedAt.Y) < 3)
+            {
+                return;
+            }
+            viewer.SaveUndo();
+            foreach (PageObject o in viewer.Selection.Select(viewer.Find).ToList())
+            {
+                o.X += to.X - from.X;
+                o.Y += to.Y - from.Y;
+                viewer.Raise(s => s.ObjectPositionAfter(o.Name, o.X, o.Y, o.W, o.H));
+            }
+            viewer.UpdateDoc();
+        }
+
+        protected override void OnMouseDoubleClick(MouseEventArgs e)
+        {
+            base.OnMouseDoubleClick(e);
+            Point page = ToPage(e.Location);
+            PageObject hit = viewer.ObjectEdit ? HitTest(page) : null;
+            viewer.Raise(s => s.MouseEvent(5, (short)(hit != null ? 1 : 0), page.X, page.Y));
+        }
+
+        protected override bool IsInputKey(Keys keyData)
+        {
+            return true;
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            viewer.Raise(s => s.KeyEvent(0, (short)e.KeyCode, (short)((int)e.Modifiers >> 16), 1));
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            float scale = Scale;
+            PointF o = Origin(scale);
+            Graphics g = e.Graphics;
+            g.FillRectangle(Brushes.DimGray, o.X + 4, o.Y + 4, viewer.PageWidth * scale, viewer.PageHeight * scale);
+            g.FillRectangle(Brushes.White, o.X, o.Y, viewer.PageWidth * scale, viewer.PageHeight * scale);
+            g.TranslateTransform(o.X, o.Y);
+            g.ScaleTransform(scale, scale);
+            List<object> page = viewer.DocumentPage(1);
+            if (page != null)
+            {
+                PageRenderer.Draw(g, page);
+            }
+            using (Pen pen = new Pen(ColorTranslator.FromOle((int)viewer.EditBoxColor), 2 / scale))
+            {
+                pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash;
+                foreach (PageObject s in viewer.Selection.Select(viewer.Find).Where(s => s != null))
+                {
+                    Rectangle r = PageRenderer.Bounds(s);
+                    r.Inflate((int)(3 / scale), (int)(3 / scale));
+                    g.DrawRectangle(pen, r);
+                }
+            }
+        }
+    }
+}

@@ -1,0 +1,166 @@
+Imports System.Diagnostics
+Imports System.Drawing
+Imports System.IO
+
+' The jobs of starting the Designer, zooming, pages, page settings, About and Exit.
+Public Class StartAndPagesTests
+	Private Shared Function GridPixels(ByVal f As frmDesigner) As Integer
+		Dim count As Integer = 0
+		Using shot As New Bitmap(f.ViewPro1.Width, f.ViewPro1.Height)
+			f.ViewPro1.Controls(0).DrawToBitmap(shot, New Rectangle(Point.Empty, shot.Size))
+			For x As Integer = 0 To shot.Width - 1 Step 2
+				For y As Integer = 0 To shot.Height - 1 Step 2
+					If shot.GetPixel(x, y).ToArgb() = Color.Silver.ToArgb() Then count += 1
+				Next
+			Next
+		End Using
+		Return count
+	End Function
+
+	<Fact>
+	Public Sub StartShowsTheMessageThenTheFittedEmptyLetterPageWithItsGrid()
+		Dim f As frmDesigner = Designer()
+		Assert.Contains("Its source code is in the directory: " & f.GetPath() & ".", StartMessage)
+		Run(Sub()
+			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
+			Assert.Equal(13, f.lstObject.Items.Count)
+			Assert.Equal("Eraser", f.lstObject.Items(12))
+			Assert.Equal({"1"}, f.cboPage.Items.Cast(Of String)())
+			Assert.Equal({"60", "80", "100", "150", "200", "250"}, f.cboZoom.Items.Cast(Of String)())
+			Assert.Equal("100", f.cboZoom.Text)
+			Assert.Equal(0, f.ViewPro1.GetObjectCount())
+			Assert.Equal(12240, f.ViewPro1.PageWidth)
+			Assert.Equal(15840, f.ViewPro1.PageHeight)
+			' Fitted: the page fits the view at the zoom in force and would not at 2% more.
+			Dim dpi As Single = f.ViewPro1.CreateGraphics().DpiX
+			Dim fits = Function(zoom As Integer) 15840 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Height AndAlso 12240 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Width
+			Assert.True(fits(f.ViewPro1.Zoom))
+			Assert.False(fits(CInt(f.ViewPro1.Zoom * 1.15)))
+			Assert.True(GridPixels(f) > 100)
+		End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub ZoomScalesThePageFromTheFittedZoom()
+		Dim f As frmDesigner = Designer()
+		Run(Sub()
+			f.cboZoom.SelectedIndex = 2
+			Dim fitted As Short = f.ViewPro1.Zoom
+			f.cboZoom.SelectedIndex = 3
+			Assert.Equal(CShort(fitted * 1.5), f.ViewPro1.Zoom)
+			f.cboZoom.SelectedIndex = 2
+			Assert.Equal(fitted, f.ViewPro1.Zoom)
+		End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub PagesKeepTheirOwnObjectsAndDeletePageRenumbersTheList()
+		Dim f As frmDesigner = Designer()
+		Run(Sub()
+			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
+			f.mnuEditAddPage_Click(Nothing, EventArgs.Empty)
+			Assert.Equal({"1", "2"}, f.cboPage.Items.Cast(Of String)())
+			Assert.Equal("2", f.cboPage.Text)
+			Assert.Equal(2, f.ViewPro1.ObjectPageIndex)
+			f.lstObject.SelectedIndex = 8
+			Events().DragAndDropMouseUp(1, 1440, 1440)
+			f.cboPage.SelectedIndex = 0
+			Assert.Equal(0, f.ViewPro1.GetObjectCount())
+			f.cboPage.SelectedIndex = 1
+			Assert.Equal(1, f.ViewPro1.GetObjectIndex("rctObject1"))
+			f.cboPage.SelectedIndex = 0
+			f.mnuEditDeletePage_Click(Nothing, EventArgs.Empty)
+			Assert.Equal({"1"}, f.cboPage.Items.Cast(Of String)())
+			Assert.Equal(1, f.ViewPro1.GetObjectPageCount())
+			Assert.Equal(1, f.ViewPro1.GetObjectIndex("rctObject1"))
+		End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub PageSettingsShowWhatIsInForceApplyOnOkAndChangeNothingOnCancel()
+		Dim f As frmDesigner = Designer()
+		Dim shown As String = ""
+		Run(Sub()
+			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
+			Answer(Sub(dialog)
+				Dim o As frmOptions = CType(dialog, frmOptions)
+				shown = String.Join(" ", o.chkGrid.Checked, o.optOrientation(0).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible)
+				o.chkGrid.Checked = False
+				o.optOrientation(1).Checked = True
+				o.lstPageSize.SelectedIndex = 13
+				o.txtPageWidth.Text = "14400"
+				o.txtPageHeight.Text = "10080"
+				o.cmdOK.PerformClick()
+			End Sub)
+			f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
+		End Sub)
+		Try
+			Assert.Equal("True True 0 False", shown)
+			Run(Sub()
+				Assert.Equal(0, f.ShowGrid)
+				Assert.Equal(VIEWPR32Lib.enumOrientation.Landscape, f.ViewPro1.Orientation)
+				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperCustomSize, f.ViewPro1.PageSize)
+				Assert.Equal(14400, f.ViewPro1.PageWidth)
+				Assert.Equal(10080, f.ViewPro1.PageHeight)
+				Assert.Equal(0, GridPixels(f))
+				Answer(Sub(dialog)
+					Dim o As frmOptions = CType(dialog, frmOptions)
+					shown = String.Join(" ", o.optOrientation(1).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible, o.txtPageWidth.Text)
+					o.chkGrid.Checked = True
+					o.lstPageSize.SelectedIndex = 0
+					o.cmdCancel.PerformClick()
+				End Sub)
+				f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
+				Assert.Equal("True 13 True 14400", shown)
+				Assert.Equal(0, f.ShowGrid)
+				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperCustomSize, f.ViewPro1.PageSize)
+			End Sub)
+		Finally
+			Run(Sub()
+				f.ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
+				f.ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperLetter
+			End Sub)
+		End Try
+	End Sub
+
+	<Fact>
+	Public Sub AboutShowsItsMessage()
+		Dim f As frmDesigner = Designer()
+		Dim text As String = Nothing
+		Run(Sub()
+			Answer(Sub(box) text = MessageText(box))
+			f.mnuHelpAbout_Click(Nothing, EventArgs.Empty)
+		End Sub)
+		Assert.StartsWith("SelvaNex Report Designer", text)
+		Assert.Contains("Copyright (c) 2004, SelvaNex", text)
+	End Sub
+
+	Private Shared Function Xdotool(ByVal arguments As String) As String
+		Using p As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+			Dim output As String = p.StandardOutput.ReadToEnd()
+			p.WaitForExit(30000)
+			Return output.Trim()
+		End Using
+	End Function
+
+	<Fact>
+	Public Sub FileExitEndsTheProgram()
+		Dim folder As String = Path.GetDirectoryName(GetType(frmDesigner).Assembly.Location)
+		Using p As Process = Process.Start(New ProcessStartInfo("mono", "Designer.exe") With {.WorkingDirectory = folder, .UseShellExecute = False})
+			Try
+				' The test's own Designer has windows of the same names, so the keys go to this process's window.
+				Dim window As String = Xdotool("search --sync --onlyvisible --pid " & p.Id & " --name ""^SelvaNex Report Designer$""").Split()(0)
+				Threading.Thread.Sleep(2000)
+				Xdotool("key Return")
+				Threading.Thread.Sleep(1000)
+				Xdotool("key --window " & window & " alt+f")
+				Threading.Thread.Sleep(500)
+				Xdotool("key --window " & window & " x")
+				Assert.True(p.WaitForExit(20000))
+				Assert.Equal(0, p.ExitCode)
+			Finally
+				If Not p.HasExited Then p.Kill()
+			End Try
+		End Using
+	End Sub
+End Class

@@ -1,0 +1,79 @@
+' Runs the Designer as its Sub Main does, on a UI thread of its own, and answers its modal
+' dialogs the way a person would.
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Ui
+	Private main As frmDesigner
+	Public StartMessage As String
+
+	''' <summary>The Designer's main window, started once and shown, its start message answered.</summary>
+	Public Function Designer() As frmDesigner
+		If main Is Nothing Then
+			Dim shown As New ManualResetEvent(False)
+			Dim t As New Thread(Sub()
+				Answer(Sub(f) StartMessage = MessageText(f))
+				main = frmDesigner.DefInstance
+				AddHandler main.Shown, Sub() shown.Set()
+				Application.Run(main)
+			End Sub)
+			t.IsBackground = True
+			t.Start()
+			shown.WaitOne()
+		End If
+		Return main
+	End Function
+
+	''' <summary>Runs a step on the UI thread and hands its exception, if any, back to the test.</summary>
+	Public Sub Run(ByVal action As Action)
+		Dim failure As Exception = Nothing
+		Designer().Invoke(New MethodInvoker(Sub()
+			Try
+				action()
+			Catch e As Exception
+				failure = e
+			End Try
+		End Sub))
+		If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
+	End Sub
+
+	''' <summary>Answers the next modal form that opens (on the UI thread) with the given step.</summary>
+	Public Sub Answer(ByVal handler As Action(Of Form))
+		Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+		AddHandler timer.Tick, Sub()
+			Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Modal)
+			If dialog Is Nothing Then Exit Sub
+			timer.Dispose()
+			handler(dialog)
+			If dialog.Visible Then dialog.Close()
+		End Sub
+		timer.Start()
+	End Sub
+
+	''' <summary>A private field of Windows Forms' own dialogs, declared on the type or a base of it.</summary>
+	Private Function Field(ByVal owner As Object, ByVal name As String) As Object
+		Dim t As Type = owner.GetType()
+		While t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
+			t = t.BaseType
+		End While
+		Return t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+	End Function
+
+	Public Function MessageText(ByVal box As Form) As String
+		Return CStr(Field(box, "msgbox_text"))
+	End Function
+
+	''' <summary>Types a path into an open or save dialog and presses its Open or Save button.</summary>
+	Public Sub ChooseFile(ByVal dialog As Form, ByVal path As String)
+		Dim owner As Object = Field(dialog, "owner")
+		CType(Field(owner, "fileNameComboBox"), ComboBox).Text = path
+		CType(Field(owner, "openSaveButton"), Button).PerformClick()
+	End Sub
+
+	''' <summary>Raises a viewer event as the control does, through AxViewPro's event plumbing.</summary>
+	Public Function Events() As AxVIEWPR32Lib.AxViewProEventMulticaster
+		Return New AxVIEWPR32Lib.AxViewProEventMulticaster(Designer().ViewPro1)
+	End Function
+End Module
