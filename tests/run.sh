@@ -9,8 +9,8 @@ export MONO_IOMAP=all
 log=$(mktemp)
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/*/bin/Debug/net48/*.Tests.dll -noshadow -appdomains denied 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
-total=$(grep -o 'Total: [0-9]*' "$log" | awk '{s += $2} END {print s + 0}')
-failed=$(grep -oE '(Failed|Errors): [0-9]*' "$log" | awk '{s += $2} END {print s + 0}')
+total=$(grep -oE 'Total: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
+failed=$(grep -oE '(Failed|Errors): +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 echo "$((total - failed)) passed, $failed failed"
 rm -f "$log"
 [ "$rc" = 0 ] && [ "$failed" = 0 ] && [ "$total" -gt 0 ]

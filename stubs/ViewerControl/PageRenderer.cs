@@ -6,7 +6,6 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Globalization;
-using System.IO;
 using System.Linq;
 using System.Text.RegularExpressions;
 using VIEWPR32Lib;
@@ -50,7 +49,7 @@ namespace ViewerStandIn
             return Rectangle.FromLTRB(Math.Min(o.X, o.X + o.W), Math.Min(o.Y, o.Y + o.H), Math.Max(o.X, o.X + o.W), Math.Max(o.Y, o.Y + o.H));
         }
 
-        private static Font TextFont(string attrib, bool underline)
+        private static Font TextFont(string attrib)
         {
             float points;
             if (!float.TryParse(Attribute(attrib, "FontSize"), NumberStyles.Float, CultureInfo.InvariantCulture, out points) || points <= 0)
@@ -58,10 +57,6 @@ namespace ViewerStandIn
                 points = 10;
             }
             FontStyle style = Attribute(attrib, "FontBold") is string b && b != "0" && b.Length > 0 ? FontStyle.Bold : FontStyle.Regular;
-            if (underline)
-            {
-                style |= FontStyle.Underline;
-            }
             string name = Attribute(attrib, "ObjectFontName") ?? FontFamily.GenericSansSerif.Name;
             // Twenty twips a point.
             return new Font(name, points * 20, style, GraphicsUnit.Pixel);
@@ -69,19 +64,29 @@ namespace ViewerStandIn
 
         private static readonly Regex RtfCode = new Regex(@"\\([a-z]+)-?\d* ?", RegexOptions.IgnoreCase);
 
+        /// <summary>Text in its font and colour; the RTF codes \qc (centred) and \ul (underlined) are applied, others dropped.</summary>
         private static void DrawText(Graphics g, PageObject o, string text, bool wrap)
         {
             string attrib = o.Attrib + ";" + o.AttribAfter;
-            bool underline = RtfCode.Matches(text).Cast<Match>().Any(m => m.Groups[1].Value == "ul");
+            string[] codes = RtfCode.Matches(text).Cast<Match>().Select(m => m.Groups[1].Value).ToArray();
+            text = RtfCode.Replace(text, "");
             StringFormat format = new StringFormat(wrap ? 0 : StringFormatFlags.NoWrap);
-            if (RtfCode.Matches(text).Cast<Match>().Any(m => m.Groups[1].Value == "qc"))
+            if (codes.Contains("qc"))
             {
                 format.Alignment = StringAlignment.Center;
             }
-            using (Font font = TextFont(attrib, underline))
+            Rectangle r = Bounds(o);
+            using (Font font = TextFont(attrib))
             using (Brush brush = new SolidBrush(ParseColor(Attribute(attrib, "ForeColor"), Color.Black)))
+            using (Pen pen = new Pen(brush, font.Size / 15))
             {
-                g.DrawString(RtfCode.Replace(text, ""), font, brush, Bounds(o), format);
+                g.DrawString(text, font, brush, r, format);
+                if (codes.Contains("ul"))
+                {
+                    float width = Math.Min(r.Width, g.MeasureString(text, font).Width);
+                    float x = format.Alignment == StringAlignment.Center ? r.X + (r.Width - width) / 2 : r.X;
+                    g.DrawLine(pen, x, r.Y + font.Size * 1.1f, x + width, r.Y + font.Size * 1.1f);
+                }
             }
         }
 
@@ -121,15 +126,6 @@ namespace ViewerStandIn
                 .ToArray();
         }
 
-        private static Image PictureOf(PageObject o)
-        {
-            if (o.Picture == null && File.Exists(ViewPro.LocalPath(o.Data)))
-            {
-                o.Picture = Image.FromFile(ViewPro.LocalPath(o.Data));
-            }
-            return o.Picture;
-        }
-
         private static Brush FillOf(string attrib)
         {
             string style = Attribute(attrib, "FillStyle");
@@ -155,10 +151,9 @@ namespace ViewerStandIn
                         DrawTable(g, o, pen);
                         break;
                     case 7:
-                        Image image = PictureOf(o);
-                        if (image != null)
+                        if (o.Picture != null)
                         {
-                            g.DrawImage(image, r);
+                            g.DrawImage(o.Picture, r);
                         }
                         break;
                     case 8:

@@ -132,7 +132,7 @@ namespace ViewerStandIn
                 {
                     picture = null;
                     Raise(s => s.NewPicture(p + 1, o.Name, o.Data));
-                    o.Picture = TakePicture();
+                    o.Picture = TakePicture() ?? LoadPicture(o.Data);
                 }
             }
             ObjectPageIndex = 1;

@@ -27,6 +27,12 @@ namespace ViewerStandIn
             return image;
         }
 
+        /// <summary>A picture from its file, or null when there is none.</summary>
+        internal static Image LoadPicture(string file)
+        {
+            return File.Exists(LocalPath(file)) ? Image.FromFile(LocalPath(file)) : null;
+        }
+
         private static object LateBoundPicture(object value)
         {
             return value == null ? null : System.Windows.Forms.LateBound.Unwrap(value);
@@ -42,7 +48,7 @@ namespace ViewerStandIn
             PageObject o = new PageObject { Name = name, Type = type, X = x, Y = y, W = w, H = h, Data = data ?? "", Fmt = fmt ?? "", Attrib = attrib ?? "", AttribAfter = attribAfter ?? "" };
             if (type == 7)
             {
-                o.Picture = TakePicture();
+                o.Picture = TakePicture() ?? LoadPicture(o.Data);
             }
             current.Add(o);
             return 1;
@@ -78,7 +84,7 @@ namespace ViewerStandIn
             SaveUndo();
             if (o.Type == 7 && o.Data != data)
             {
-                o.Picture = null;
+                o.Picture = LoadPicture(data);
             }
             selection[0] = o.Name = name;
             o.X = x;

@@ -43,7 +43,7 @@ Friend Module Ui
 	Public Sub Answer(ByVal handler As Action(Of Form))
 		Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
 		AddHandler timer.Tick, Sub()
-			Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Modal)
+			Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Modal)
 			If dialog Is Nothing Then Exit Sub
 			timer.Dispose()
 			handler(dialog)
