@@ -60,7 +60,7 @@ Public Class ObjectTests
 			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
 			For Each file As String In {jpg, png}
 				Answer(Sub(dialog)
-					filter = CType(dialog.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), FileDialog).Filter
+					filter = CType(Field(dialog, "owner"), FileDialog).Filter
 					ChooseFile(dialog, file)
 				End Sub)
 				Drop(f, 5, 720, 720)
@@ -73,6 +73,16 @@ Public Class ObjectTests
 			Answer(Sub(dialog) dialog.Close())
 			Drop(f, 5, 720, 720)
 			Assert.Equal(2, f.ViewPro1.GetObjectCount())
+			' A metafile keeps the aspect of its frame: the Letter page saved as one is 2 inches wide.
+			Dim emf As String = Path.Combine(folder, "page1.emf")
+			Answer(Sub(dialog) ChooseFile(dialog, emf))
+			f.mnuFileSaveAsMetafile_Click(Nothing, EventArgs.Empty)
+			Answer(Sub(dialog) ChooseFile(dialog, emf))
+			Drop(f, 5, 0, 0)
+			Dim size As String() = Info(f, "picObject3").Split(" "c)
+			Assert.Equal("2880", size(4))
+			Assert.InRange(CInt(size(5)), 3700, 3760)
+			Assert.NotEqual(0, f.ViewPro1.GetObjectPictureHandle("picObject3"))
 		End Sub)
 		Assert.StartsWith("All Picture Files (*.bmp;*.jpg;*.gif;*.png;*.tif;*.wmf;*.emf)|*.bmp;*.jpg;*.gif;*.png;*.tif;*.wmf;*.emf|BMP Files (*.bmp)|*.bmp|", filter)
 	End Sub

@@ -39,8 +39,8 @@ Friend Module Ui
 		If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
 	End Sub
 
-	''' <summary>Answers the next modal form that opens (on the UI thread) with the given step.</summary>
-	Public Sub Answer(ByVal handler As Action(Of Form))
+	''' <summary>Answers the next modal form that opens (on the UI thread) with the given step; disposing the timer withdraws the answer.</summary>
+	Public Function Answer(ByVal handler As Action(Of Form)) As IDisposable
 		Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
 		AddHandler timer.Tick, Sub()
 			Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Modal)
@@ -50,10 +50,11 @@ Friend Module Ui
 			If dialog.Visible Then dialog.Close()
 		End Sub
 		timer.Start()
-	End Sub
+		Return timer
+	End Function
 
 	''' <summary>A private field of Windows Forms' own dialogs, declared on the type or a base of it.</summary>
-	Private Function Field(ByVal owner As Object, ByVal name As String) As Object
+	Public Function Field(ByVal owner As Object, ByVal name As String) As Object
 		Dim t As Type = owner.GetType()
 		While t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
 			t = t.BaseType
