@@ -16,11 +16,6 @@ Public Class FileTests
 		Return String.Join(" ", name, type, f.ViewPro1.X, f.ViewPro1.Y, f.ViewPro1.ObjectWidth, f.ViewPro1.ObjectHeight, f.ViewPro1.String, f.ViewPro1.TableFormat, f.ViewPro1.String2, f.ViewPro1.String3)
 	End Function
 
-	Private Shared Sub Drop(ByVal f As frmDesigner, ByVal entry As Integer, ByVal x As Integer, ByVal y As Integer)
-		f.lstObject.SelectedIndex = entry
-		Events().DragAndDropMouseUp(1, x, y)
-	End Sub
-
 	''' <summary>Runs a File menu step that opens a file dialog, answering it with the path.</summary>
 	Private Shared Sub WithFile(ByVal path As String, ByVal menuStep As Action)
 		Answer(Sub(dialog) ChooseFile(dialog, path))

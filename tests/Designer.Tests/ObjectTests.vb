@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
@@ -10,11 +9,6 @@ Public Class ObjectTests
 		Dim type As Short = f.ViewPro1.GetObjectInfo(name)
 		Return String.Join(" ", name, type, f.ViewPro1.X, f.ViewPro1.Y, f.ViewPro1.ObjectWidth, f.ViewPro1.ObjectHeight)
 	End Function
-
-	Private Shared Sub Drop(ByVal f As frmDesigner, ByVal entry As Integer, ByVal x As Integer, ByVal y As Integer)
-		f.lstObject.SelectedIndex = entry
-		Events().DragAndDropMouseUp(1, x, y)
-	End Sub
 
 	<Fact>
 	Public Sub DropAddsEachKindAtTheReleasePointUnderAUniqueNameAloneSelected()
@@ -48,7 +42,7 @@ Public Class ObjectTests
 	<Fact>
 	Public Sub PictureDropAsksForTheFileAndShowsItTwoInchesWide()
 		Dim f As frmDesigner = Designer()
-		Dim folder As String = Path.Combine(Path.GetTempPath(), "designer-pictures")
+		Dim folder As String = Path.Combine(Path.GetTempPath(), "designer-pictures-" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(folder)
 		Dim jpg As String = Path.Combine(folder, "photo.jpg"), png As String = Path.Combine(folder, "drawing.png")
 		Using b As New Bitmap(40, 20)
@@ -85,13 +79,6 @@ Public Class ObjectTests
 			Assert.NotEqual(0, f.ViewPro1.GetObjectPictureHandle("picObject3"))
 		End Sub)
 		Assert.StartsWith("All Picture Files (*.bmp;*.jpg;*.gif;*.png;*.tif;*.wmf;*.emf)|*.bmp;*.jpg;*.gif;*.png;*.tif;*.wmf;*.emf|BMP Files (*.bmp)|*.bmp|", filter)
-	End Sub
-
-	Private Shared Sub Xdotool(ByVal arguments As String)
-		Using p As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardError = True})
-			p.WaitForExit(30000)
-		End Using
-		Threading.Thread.Sleep(300)
 	End Sub
 
 	<Fact>

@@ -135,14 +135,6 @@ Public Class StartAndPagesTests
 		Assert.Contains("Copyright (c) 2004, SelvaNex", text)
 	End Sub
 
-	Private Shared Function Xdotool(ByVal arguments As String) As String
-		Using p As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-			Dim output As String = p.StandardOutput.ReadToEnd()
-			p.WaitForExit(30000)
-			Return output.Trim()
-		End Using
-	End Function
-
 	<Fact>
 	Public Sub FileExitEndsTheProgram()
 		Dim folder As String = Path.GetDirectoryName(GetType(frmDesigner).Assembly.Location)

@@ -1,5 +1,6 @@
 ' Runs the Designer as its Sub Main does, on a UI thread of its own, and answers its modal
 ' dialogs the way a person would.
+Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Threading
 
@@ -72,6 +73,22 @@ Friend Module Ui
 		CType(Field(owner, "fileNameComboBox"), ComboBox).Text = path
 		CType(Field(owner, "openSaveButton"), Button).PerformClick()
 	End Sub
+
+	''' <summary>Drops an entry of the object list on the page, as the viewer reports a release over it.</summary>
+	Public Sub Drop(ByVal f As frmDesigner, ByVal entry As Integer, ByVal x As Integer, ByVal y As Integer)
+		f.lstObject.SelectedIndex = entry
+		Events().DragAndDropMouseUp(1, x, y)
+	End Sub
+
+	''' <summary>Runs xdotool (mouse and keys under X, as a person would use them) and lets the windows take it in.</summary>
+	Public Function Xdotool(ByVal arguments As String) As String
+		Using p As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+			Dim output As String = p.StandardOutput.ReadToEnd()
+			p.WaitForExit(30000)
+			Thread.Sleep(300)
+			Return output.Trim()
+		End Using
+	End Function
 
 	''' <summary>Raises a viewer event as the control does, through AxViewPro's event plumbing.</summary>
 	Public Function Events() As AxVIEWPR32Lib.AxViewProEventMulticaster
