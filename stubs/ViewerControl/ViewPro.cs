@@ -113,9 +113,8 @@ namespace ViewerStandIn
         public uint BackColor { get; set; }
         public enumObjectSelect ObjectSelect { get; set; }
         public enumPrintDialog PrintDialog { get; set; }
-        public string EditBoxInfo { get; private set; }
-        public int ShiftX { get; private set; }
-        public int ShiftY { get; private set; }
+        private string editBoxInfo;
+        private int shiftX, shiftY;
 
         // What GetObjectInfo, GetMemObjectInfo, GetMetaFileInfo and the file dialog hand back.
         public int X { get; set; }
@@ -129,14 +128,14 @@ namespace ViewerStandIn
 
         public short SetEditBoxInfo(string info)
         {
-            EditBoxInfo = info;
+            editBoxInfo = info;
             return 1;
         }
 
         public short SetShiftDistance(int dx, int dy)
         {
-            ShiftX = dx;
-            ShiftY = dy;
+            shiftX = dx;
+            shiftY = dy;
             return 1;
         }
 
@@ -200,11 +199,6 @@ namespace ViewerStandIn
         internal static string LocalPath(string path)
         {
             return (path ?? "").Replace('\\', Path.DirectorySeparatorChar);
-        }
-
-        public void AboutBox()
-        {
-            MessageBox.Show("Viewer control stand-in", "About");
         }
 
         // Object pages.

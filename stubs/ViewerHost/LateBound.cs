@@ -38,6 +38,7 @@ namespace System.Windows.Forms
             return value;
         }
 
+        /// <summary>Calls the member of that name (a property as get_Name or set_Name) on the object behind a proxy.</summary>
         public static object Call(object proxy, string name, params object[] args)
         {
             object target = Unwrap(proxy);
@@ -46,18 +47,9 @@ namespace System.Windows.Forms
             {
                 throw new MissingMethodException(target.GetType().FullName, name);
             }
-            ParameterInfo[] parameters = method.GetParameters();
-            object[] values = new object[parameters.Length];
-            for (int i = 0; i < parameters.Length; i++)
-            {
-                object arg = i < args.Length ? args[i] : null;
-                Type type = parameters[i].ParameterType;
-                values[i] = arg == null || type.IsInstanceOfType(arg) ? arg
-                    : type.IsEnum ? Enum.ToObject(type, arg) : Convert.ChangeType(arg, type);
-            }
             try
             {
-                return method.Invoke(target, values);
+                return method.Invoke(target, args);
             }
             catch (TargetInvocationException e)
             {
@@ -75,13 +67,7 @@ namespace System.Windows.Forms
             IMethodCallMessage call = (IMethodCallMessage)msg;
             try
             {
-                object result = Call(target, call.MethodName, call.Args);
-                Type returnType = ((MethodInfo)call.MethodBase).ReturnType;
-                if (result != null && returnType != typeof(void) && !returnType.IsInstanceOfType(result) && !RemotingServices.IsTransparentProxy(result))
-                {
-                    result = returnType.IsEnum ? Enum.ToObject(returnType, result) : Convert.ChangeType(result, returnType);
-                }
-                return new ReturnMessage(result, null, 0, call.LogicalCallContext, call);
+                return new ReturnMessage(Call(target, call.MethodName, call.Args), null, 0, call.LogicalCallContext, call);
             }
             catch (Exception e)
             {
