@@ -1,6 +1,7 @@
 Imports System.Diagnostics
 Imports System.Drawing
 Imports System.IO
+Imports System.Runtime.InteropServices
 
 ' The jobs of starting the Designer, zooming, pages, page settings, About and Exit.
 Public Class StartAndPagesTests
@@ -135,8 +136,41 @@ Public Class StartAndPagesTests
 		Assert.Contains("Copyright (c) 2004, SelvaNex", text)
 	End Sub
 
-	<Fact>
-	Public Sub FileExitEndsTheProgram()
+	<StructLayout(LayoutKind.Sequential)>
+	Private Structure ClientMessage
+		Public Type As Integer
+		Public Serial As IntPtr
+		Public SendEvent As Integer
+		Public Display As IntPtr
+		Public Window As IntPtr
+		Public MessageType As IntPtr
+		Public Format As Integer
+		<MarshalAs(UnmanagedType.ByValArray, SizeConst:=17)> Public Data As IntPtr()
+	End Structure
+
+	<DllImport("libX11.so.6")> Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+	End Function
+	<DllImport("libX11.so.6")> Private Shared Function XInternAtom(ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
+	End Function
+	<DllImport("libX11.so.6")> Private Shared Function XSendEvent(ByVal display As IntPtr, ByVal window As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByRef message As ClientMessage) As Integer
+	End Function
+	<DllImport("libX11.so.6")> Private Shared Function XCloseDisplay(ByVal display As IntPtr) As Integer
+	End Function
+
+	''' <summary>Asks a window to close as a window manager does: WM_PROTOCOLS with WM_DELETE_WINDOW.</summary>
+	Private Shared Sub CloseWindow(ByVal window As String)
+		Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+		Dim message As New ClientMessage With {.Type = 33, .Window = New IntPtr(Long.Parse(window)), .Format = 32, .Data = New IntPtr(16) {}}
+		message.MessageType = XInternAtom(display, "WM_PROTOCOLS", False)
+		message.Data(0) = XInternAtom(display, "WM_DELETE_WINDOW", False)
+		XSendEvent(display, message.Window, False, IntPtr.Zero, message)
+		XCloseDisplay(display)
+	End Sub
+
+	<Theory>
+	<InlineData(True)>
+	<InlineData(False)>
+	Public Sub FileExitAndClosingTheWindowEndTheProgram(ByVal byMenu As Boolean)
 		Dim folder As String = Path.GetDirectoryName(GetType(frmDesigner).Assembly.Location)
 		Using p As Process = Process.Start(New ProcessStartInfo("mono", "Designer.exe") With {.WorkingDirectory = folder, .UseShellExecute = False})
 			Try
@@ -145,9 +179,12 @@ Public Class StartAndPagesTests
 				Threading.Thread.Sleep(2000)
 				Xdotool("key Return")
 				Threading.Thread.Sleep(1000)
-				Xdotool("key --window " & window & " alt+f")
-				Threading.Thread.Sleep(500)
-				Xdotool("key --window " & window & " x")
+				If byMenu Then
+					Xdotool("key --window " & window & " alt+f")
+					Xdotool("key --window " & window & " x")
+				Else
+					CloseWindow(window)
+				End If
 				Assert.True(p.WaitForExit(20000))
 				Assert.Equal(0, p.ExitCode)
 			Finally
