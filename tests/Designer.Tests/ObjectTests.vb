@@ -40,6 +40,21 @@ Public Class ObjectTests
 	End Sub
 
 	<Fact>
+	Public Sub UniqueNamesSkipTheNamesInUse()
+		Dim f As frmDesigner = Designer()
+		Run(Sub()
+			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
+			Drop(f, 0, 0, 0)
+			Drop(f, 0, 0, 0)
+			f.ViewPro1.SelectObject("")
+			f.ViewPro1.SelectObject("txtObject1")
+			f.mnuEditDelete_Click(Nothing, EventArgs.Empty)
+			Drop(f, 0, 0, 0)
+			Assert.Equal("txtObject3", f.ViewPro1.GetSelectedObject())
+		End Sub)
+	End Sub
+
+	<Fact>
 	Public Sub PictureDropAsksForTheFileAndShowsItTwoInchesWide()
 		Dim f As frmDesigner = Designer()
 		Dim folder As String = Path.Combine(Path.GetTempPath(), "designer-pictures-" & Guid.NewGuid().ToString("N"))

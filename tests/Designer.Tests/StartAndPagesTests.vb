@@ -125,6 +125,27 @@ Public Class StartAndPagesTests
 	End Sub
 
 	<Fact>
+	Public Sub PageSizeFollowsTheListAndLandscapeSwapsWidthAndHeight()
+		Dim f As frmDesigner = Designer()
+		Run(Sub()
+			Answer(Sub(dialog)
+				Dim o As frmOptions = CType(dialog, frmOptions)
+				o.optOrientation(1).Checked = True
+				o.lstPageSize.SelectedIndex = 8
+				o.cmdOK.PerformClick()
+			End Sub)
+			f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
+			Try
+				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperA4, f.ViewPro1.PageSize)
+				Assert.Equal({16838, 11906}, {f.ViewPro1.PageWidth, f.ViewPro1.PageHeight})
+			Finally
+				f.ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
+				f.ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperLetter
+			End Try
+		End Sub)
+	End Sub
+
+	<Fact>
 	Public Sub AboutShowsItsMessage()
 		Dim f As frmDesigner = Designer()
 		Dim text As String = Nothing
