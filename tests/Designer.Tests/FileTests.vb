@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 
 ' The File menu's jobs: New, Open, Save, the three Save As kinds, metafile export and Print.
+<Collection("Designer")>
 Public Class FileTests
 	Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "designer-files-" & Guid.NewGuid().ToString("N"))
 

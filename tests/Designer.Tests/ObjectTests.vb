@@ -4,6 +4,7 @@ Imports System.IO
 
 ' The object jobs: dropping every kind, selecting and moving, the Edit Object dialog with its fonts,
 ' and the Edit menu.
+<Collection("Designer")>
 Public Class ObjectTests
 	Private Shared Function Info(ByVal f As frmDesigner, ByVal name As String) As String
 		Dim type As Short = f.ViewPro1.GetObjectInfo(name)

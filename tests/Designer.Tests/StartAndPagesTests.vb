@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Runtime.InteropServices
 
 ' The jobs of starting the Designer, zooming, pages, page settings, About and Exit.
+<Collection("Designer")>
 Public Class StartAndPagesTests
 	Private Shared Function GridPixels(ByVal f As frmDesigner) As Integer
 		Dim count As Integer = 0

@@ -95,3 +95,17 @@ Friend Module Ui
 		Return New AxVIEWPR32Lib.AxViewProEventMulticaster(Designer().ViewPro1)
 	End Function
 End Module
+
+''' <summary>All tests share one Designer; at the end its forms are disposed on their own thread, so that none is left to a finalizer at exit.</summary>
+<CollectionDefinition("Designer")>
+Public Class DesignerSession
+	Implements ICollectionFixture(Of DesignerSession), IDisposable
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		Run(Sub()
+			frmEdit.DefInstance.Dispose()
+			frmOptions.DefInstance.Dispose()
+			Designer().Dispose()
+		End Sub)
+	End Sub
+End Class
