@@ -11,7 +11,7 @@ namespace ViewerStandIn
 {
     public class PageWindow : Panel
     {
-        private const int Margin = 20;
+        private const int PageMargin = 20;
         private readonly ViewPro viewer;
 
         public PageWindow(ViewPro viewer)
@@ -24,7 +24,7 @@ namespace ViewerStandIn
         }
 
         /// <summary>Pixels a twip at the control's Zoom.</summary>
-        internal float Scale
+        internal float PixelsPerTwip
         {
             get
             {
@@ -40,30 +40,30 @@ namespace ViewerStandIn
             using (Graphics g = CreateGraphics())
             {
                 float perTwip = g.DpiX / ViewPro.Inch;
-                float fit = Math.Min((ClientSize.Width - 2 * Margin) / (viewer.PageWidth * perTwip),
-                    (ClientSize.Height - 2 * Margin) / (viewer.PageHeight * perTwip));
+                float fit = Math.Min((ClientSize.Width - 2 * PageMargin) / (viewer.PageWidth * perTwip),
+                    (ClientSize.Height - 2 * PageMargin) / (viewer.PageHeight * perTwip));
                 return (short)Math.Max(1, Math.Floor(fit * 100));
             }
         }
 
         internal void UpdateScrollSize()
         {
-            float scale = Scale;
-            AutoScrollMinSize = new Size((int)(viewer.PageWidth * scale) + 2 * Margin, (int)(viewer.PageHeight * scale) + 2 * Margin);
+            float scale = PixelsPerTwip;
+            AutoScrollMinSize = new Size((int)(viewer.PageWidth * scale) + 2 * PageMargin, (int)(viewer.PageHeight * scale) + 2 * PageMargin);
         }
 
         /// <summary>The page's top left corner in window pixels: centred when it fits, else scrolled.</summary>
         private PointF Origin(float scale)
         {
             float w = viewer.PageWidth * scale, h = viewer.PageHeight * scale;
-            return new PointF(w + 2 * Margin < ClientSize.Width ? (ClientSize.Width - w) / 2 : Margin + AutoScrollPosition.X,
-                h + 2 * Margin < ClientSize.Height ? (ClientSize.Height - h) / 2 : Margin + AutoScrollPosition.Y);
+            return new PointF(w + 2 * PageMargin < ClientSize.Width ? (ClientSize.Width - w) / 2 : PageMargin + AutoScrollPosition.X,
+                h + 2 * PageMargin < ClientSize.Height ? (ClientSize.Height - h) / 2 : PageMargin + AutoScrollPosition.Y);
         }
 
         /// <summary>A window point in page twips.</summary>
         internal Point ToPage(Point p)
         {
-            float scale = Scale;
+            float scale = PixelsPerTwip;
             PointF o = Origin(scale);
             return new Point((int)Math.Round((p.X - o.X) / scale), (int)Math.Round((p.Y - o.Y) / scale));
         }
@@ -74,7 +74,7 @@ namespace ViewerStandIn
         /// <summary>The topmost object under a page point, or null.</summary>
         private PageObject HitTest(Point page)
         {
-            int slack = (int)(4 / Scale);
+            int slack = (int)(4 / PixelsPerTwip);
             return viewer.Objects.Reverse().FirstOrDefault(o =>
             {
                 Rectangle r = PageRenderer.Bounds(o);
@@ -149,7 +149,7 @@ namespace ViewerStandIn
 
         protected override void OnPaint(PaintEventArgs e)
         {
-            float scale = Scale;
+            float scale = PixelsPerTwip;
             PointF o = Origin(scale);
             Graphics g = e.Graphics;
             g.FillRectangle(Brushes.DimGray, o.X + 4, o.Y + 4, viewer.PageWidth * scale, viewer.PageHeight * scale);
