@@ -23,27 +23,36 @@ namespace ViewerStandIn
             TabStop = true;
         }
 
-        /// <summary>Pixels a twip at the control's Zoom.</summary>
-        internal float PixelsPerTwip
+        private float dpi;
+
+        /// <summary>Pixels a twip at 100%, read from the screen once.</summary>
+        private float PixelsPerTwipAtFullSize
         {
             get
             {
-                using (Graphics g = CreateGraphics())
+                if (dpi == 0)
                 {
-                    return g.DpiX / ViewPro.Inch * viewer.Zoom / 100f;
+                    using (Graphics g = CreateGraphics())
+                    {
+                        dpi = g.DpiX;
+                    }
                 }
+                return dpi / ViewPro.Inch;
             }
+        }
+
+        /// <summary>Pixels a twip at the control's Zoom.</summary>
+        internal float PixelsPerTwip
+        {
+            get { return PixelsPerTwipAtFullSize * viewer.Zoom / 100f; }
         }
 
         internal short FitZoom()
         {
-            using (Graphics g = CreateGraphics())
-            {
-                float perTwip = g.DpiX / ViewPro.Inch;
-                float fit = Math.Min((ClientSize.Width - 2 * PageMargin) / (viewer.PageWidth * perTwip),
-                    (ClientSize.Height - 2 * PageMargin) / (viewer.PageHeight * perTwip));
-                return (short)Math.Max(1, Math.Floor(fit * 100));
-            }
+            float perTwip = PixelsPerTwipAtFullSize;
+            float fit = Math.Min((ClientSize.Width - 2 * PageMargin) / (viewer.PageWidth * perTwip),
+                (ClientSize.Height - 2 * PageMargin) / (viewer.PageHeight * perTwip));
+            return (short)Math.Max(1, Math.Floor(fit * 100));
         }
 
         internal void UpdateScrollSize()

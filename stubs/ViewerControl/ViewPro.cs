@@ -311,13 +311,14 @@ namespace ViewerStandIn
 
         public short SelectObject(string name)
         {
+            PageObject o = Find(name);
             if (string.IsNullOrEmpty(name))
             {
                 selection.Clear();
             }
-            else if (Find(name) != null && !selection.Contains(Find(name).Name))
+            else if (o != null && !selection.Contains(o.Name))
             {
-                selection.Add(Find(name).Name);
+                selection.Add(o.Name);
             }
             window.Invalidate();
             return 1;
