@@ -1,7 +1,7 @@
 namespace VIEWPR32Lib
 {
-    // The delegates that the event provider, the sink helper and AxViewPro's events use, one per
-    // _DViewProEvents method, with that method's parameters.
+    // The delegates that the event provider and the sink helper use, one per _DViewProEvents
+    // method, with that method's parameters. AxViewPro's events use 001's own delegates.
 
     public delegate void _DViewProEvents_ErrorEventHandler(short number, string description);
     public delegate void _DViewProEvents_NewParagraphLineEventHandler(short lineNum, string lineText);

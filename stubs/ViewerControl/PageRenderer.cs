@@ -15,7 +15,7 @@ namespace ViewerStandIn
     public static class PageRenderer
     {
         /// <summary>The value of Key in an attribute string of "Key=Value" pairs split by ";", or null.</summary>
-        public static string Attribute(string attrib, string key)
+        private static string Attribute(string attrib, string key)
         {
             foreach (string pair in (attrib ?? "").Split(';'))
             {
@@ -29,7 +29,7 @@ namespace ViewerStandIn
         }
 
         /// <summary>A colour written as RGB(r, g, b) or as an OLE colour number.</summary>
-        public static Color ParseColor(string value, Color fallback)
+        private static Color ParseColor(string value, Color fallback)
         {
             if (value == null)
             {
@@ -117,7 +117,7 @@ namespace ViewerStandIn
         private const int Inch = ViewPro.Inch;
 
         /// <summary>The points of a poly part: "x,y" pairs split by spaces, in thousandths of the object's box.</summary>
-        public static PointF[] PolyPoints(PageObject o, string part)
+        private static PointF[] PolyPoints(PageObject o, string part)
         {
             return part.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries)
                 .Select(p => p.Split(','))
@@ -132,7 +132,7 @@ namespace ViewerStandIn
             return style == null || style == "0" ? null : new SolidBrush(ParseColor(Attribute(attrib, "FillColor"), Color.Black));
         }
 
-        public static void DrawObject(Graphics g, PageObject o)
+        private static void DrawObject(Graphics g, PageObject o)
         {
             string all = o.Attrib + ";" + o.AttribAfter;
             using (Pen pen = new Pen(ParseColor(Attribute(all, "ForeColor"), Color.Black), 0))
@@ -141,7 +141,7 @@ namespace ViewerStandIn
                 Rectangle r = Bounds(o);
                 switch (o.Type)
                 {
-                    case 1: case 3: case 4:
+                    case 1: case 4:
                         DrawText(g, o, o.Data, false);
                         break;
                     case 2:
@@ -159,7 +159,7 @@ namespace ViewerStandIn
                     case 8:
                         g.DrawLine(pen, o.X, o.Y, o.X + o.W, o.Y + o.H);
                         break;
-                    case 9: case 12:
+                    case 9:
                         if (fill != null) g.FillRectangle(fill, r);
                         g.DrawRectangle(pen, r);
                         break;
@@ -205,7 +205,7 @@ namespace ViewerStandIn
             }
         }
 
-        public static void DrawGrid(Graphics g, GridMark grid)
+        private static void DrawGrid(Graphics g, GridMark grid)
         {
             using (Pen pen = new Pen(Color.Silver, 0) { DashStyle = Dash(grid.PenStyle) })
             {
@@ -228,7 +228,7 @@ namespace ViewerStandIn
                 {
                     DrawGrid(g, grid);
                 }
-                else if (((PageObject)item).Type != 17)
+                else
                 {
                     DrawObject(g, (PageObject)item);
                 }

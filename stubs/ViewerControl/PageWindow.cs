@@ -88,7 +88,7 @@ namespace ViewerStandIn
             {
                 Rectangle r = PageRenderer.Bounds(o);
                 r.Inflate(slack, slack);
-                return o.Type != 17 && r.Contains(page);
+                return r.Contains(page);
             });
         }
 

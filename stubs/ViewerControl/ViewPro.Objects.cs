@@ -16,13 +16,12 @@ namespace ViewerStandIn
         /// <summary>The picture that AddObject gives to the next picture object (the host's late-bound StdPicture).</summary>
         public object Picture
         {
-            get { return picture; }
             set { picture = value; }
         }
 
         private Image TakePicture()
         {
-            Image image = (Image)LateBoundPicture(picture);
+            Image image = (Image)System.Windows.Forms.LateBound.Unwrap(picture);
             picture = null;
             return image;
         }
@@ -33,11 +32,6 @@ namespace ViewerStandIn
             return File.Exists(LocalPath(file)) ? Image.FromFile(LocalPath(file)) : null;
         }
 
-        private static object LateBoundPicture(object value)
-        {
-            return value == null ? null : System.Windows.Forms.LateBound.Unwrap(value);
-        }
-
         public short AddObject(string name, short type, int x, int y, int w, int h, string data, string fmt, string attrib, string attribAfter)
         {
             if (string.IsNullOrEmpty(name) || Find(name) != null)
@@ -45,7 +39,7 @@ namespace ViewerStandIn
                 return 0;
             }
             SaveUndo();
-            PageObject o = new PageObject { Name = name, Type = type, X = x, Y = y, W = w, H = h, Data = data ?? "", Fmt = fmt ?? "", Attrib = attrib ?? "", AttribAfter = attribAfter ?? "" };
+            PageObject o = new PageObject { Name = name, Type = type, X = x, Y = y, W = w, H = h, Data = data, Fmt = fmt, Attrib = attrib, AttribAfter = attribAfter };
             if (type == 7)
             {
                 o.Picture = TakePicture() ?? LoadPicture(o.Data);
@@ -131,7 +125,7 @@ namespace ViewerStandIn
         public short SelectAll()
         {
             selection.Clear();
-            selection.AddRange(current.Where(o => o.Type != 17).Select(o => o.Name));
+            selection.AddRange(current.Select(o => o.Name));
             window.Invalidate();
             return (short)selection.Count;
         }
@@ -285,19 +279,19 @@ namespace ViewerStandIn
         /// <summary>The text between the first token1 and the next token2, or "".</summary>
         public string ParseStr(string str, string token1, string token2)
         {
-            int start = (str ?? "").IndexOf(token1 ?? "", StringComparison.Ordinal);
-            if (string.IsNullOrEmpty(token1) || start < 0)
+            int start = str.IndexOf(token1, StringComparison.Ordinal);
+            if (start < 0)
             {
                 return "";
             }
             start += token1.Length;
-            int end = str.IndexOf(token2 ?? "", start, StringComparison.Ordinal);
-            return string.IsNullOrEmpty(token2) || end < 0 ? "" : str.Substring(start, end - start);
+            int end = str.IndexOf(token2, start, StringComparison.Ordinal);
+            return end < 0 ? "" : str.Substring(start, end - start);
         }
 
         public string ReplaceStr(string input, string find, string replacement)
         {
-            return string.IsNullOrEmpty(find) ? input : (input ?? "").Replace(find, replacement ?? "");
+            return input.Replace(find, replacement);
         }
 
         // Dragging an entry of the object list onto the page.

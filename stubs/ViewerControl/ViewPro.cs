@@ -2,7 +2,7 @@
 // AxInterop.VIEWPR32Lib and created by the ActiveX host stand-in from its CLSID. It keeps the
 // document the Designer edits for real (pages of objects, selection, copy buffer, undo), raises the
 // control's events on its sinks and draws plainly on its window (PageWindow). Only the members that
-// the Designer calls are here; shared/VIEWER.md says what each must do.
+// the Designer calls are here.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -113,8 +113,6 @@ namespace ViewerStandIn
         public uint BackColor { get; set; }
         public enumObjectSelect ObjectSelect { get; set; }
         public enumPrintDialog PrintDialog { get; set; }
-        private string editBoxInfo;
-        private int shiftX, shiftY;
 
         // What GetObjectInfo, GetMemObjectInfo, GetMetaFileInfo and the file dialog hand back.
         public int X { get; set; }
@@ -128,14 +126,11 @@ namespace ViewerStandIn
 
         public short SetEditBoxInfo(string info)
         {
-            editBoxInfo = info;
             return 1;
         }
 
         public short SetShiftDistance(int dx, int dy)
         {
-            shiftX = dx;
-            shiftY = dy;
             return 1;
         }
 

@@ -13,7 +13,6 @@ namespace System.Windows.Forms
         private readonly Guid clsid;
         private object control;
         private object ocx;
-        private AboutBoxDelegate aboutBox;
 
         protected AxHost(string clsid)
         {
@@ -24,7 +23,6 @@ namespace System.Windows.Forms
 
         public enum ActiveXInvokeKind { MethodInvoke, PropertyGet, PropertySet }
 
-        [Serializable]
         public class State
         {
         }
@@ -34,10 +32,7 @@ namespace System.Windows.Forms
         {
             public ClsidAttribute(string clsid)
             {
-                Value = clsid;
             }
-
-            public string Value { get; }
         }
 
         public class InvalidActiveXStateException : Exception
@@ -123,7 +118,6 @@ namespace System.Windows.Forms
 
         protected void SetAboutBoxDelegate(AboutBoxDelegate d)
         {
-            aboutBox = d;
         }
 
         protected static Color GetColorFromOleColor(uint color)

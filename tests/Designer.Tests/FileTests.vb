@@ -139,7 +139,7 @@ Public Class FileTests
 		Dim bytes As Byte() = IO.File.ReadAllBytes(file)
 		Dim record As Integer = BitConverter.ToInt32(bytes, 4)
 		Assert.Equal(81, BitConverter.ToInt32(bytes, record))
-		Dim bits As Integer = record + BitConverter.ToInt32(bytes, record + 64)
+		Dim bits As Integer = record + BitConverter.ToInt32(bytes, record + 56)
 		Dim colors As New List(Of Color)
 		For i As Integer = bits To bytes.Length - 24 Step 3
 			colors.Add(Color.FromArgb(bytes(i + 2), bytes(i + 1), bytes(i)))

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Drawing
 Imports System.IO
 Imports System.Runtime.InteropServices
@@ -19,27 +18,21 @@ Public Class StartAndPagesTests
 		Return count
 	End Function
 
+	''' <summary>What the window shows, as Ui takes it when the Designer is first shown.</summary>
+	Friend Shared Function State(ByVal f As frmDesigner) As String
+		' Fitted: the page fits the view at the zoom in force and would not at 15% more.
+		Dim dpi As Single = f.ViewPro1.CreateGraphics().DpiX
+		Dim fits = Function(zoom As Integer) 15840 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Height AndAlso 12240 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Width
+		Return String.Join(" ", f.lstObject.Items.Count, f.lstObject.Items(12), String.Join(",", f.cboPage.Items.Cast(Of String)()),
+			String.Join(",", f.cboZoom.Items.Cast(Of String)()), f.cboZoom.Text, f.ViewPro1.GetObjectCount(), f.ViewPro1.PageWidth, f.ViewPro1.PageHeight,
+			fits(f.ViewPro1.Zoom), fits(CInt(f.ViewPro1.Zoom * 1.15)), GridPixels(f) > 100)
+	End Function
+
 	<Fact>
 	Public Sub StartShowsTheMessageThenTheFittedEmptyLetterPageWithItsGrid()
 		Dim f As frmDesigner = Designer()
 		Assert.Contains("Its source code is in the directory: " & f.GetPath() & ".", StartMessage)
-		Run(Sub()
-			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
-			Assert.Equal(13, f.lstObject.Items.Count)
-			Assert.Equal("Eraser", f.lstObject.Items(12))
-			Assert.Equal({"1"}, f.cboPage.Items.Cast(Of String)())
-			Assert.Equal({"60", "80", "100", "150", "200", "250"}, f.cboZoom.Items.Cast(Of String)())
-			Assert.Equal("100", f.cboZoom.Text)
-			Assert.Equal(0, f.ViewPro1.GetObjectCount())
-			Assert.Equal(12240, f.ViewPro1.PageWidth)
-			Assert.Equal(15840, f.ViewPro1.PageHeight)
-			' Fitted: the page fits the view at the zoom in force and would not at 2% more.
-			Dim dpi As Single = f.ViewPro1.CreateGraphics().DpiX
-			Dim fits = Function(zoom As Integer) 15840 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Height AndAlso 12240 * dpi / 1440 * zoom / 100 <= f.ViewPro1.Width
-			Assert.True(fits(f.ViewPro1.Zoom))
-			Assert.False(fits(CInt(f.ViewPro1.Zoom * 1.15)))
-			Assert.True(GridPixels(f) > 100)
-		End Sub)
+		Assert.Equal("13 Eraser 1 60,80,100,150,200,250 100 0 12240 15840 True False True", StartState)
 	End Sub
 
 	<Fact>

@@ -1,6 +1,5 @@
 ' Runs the Designer as its Sub Main does, on a UI thread of its own, and answers its modal
 ' dialogs the way a person would.
-Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Threading
 
@@ -9,15 +8,23 @@ Imports System.Threading
 Friend Module Ui
 	Private main As frmDesigner
 	Public StartMessage As String
+	Public StartState As String
 
-	''' <summary>The Designer's main window, started once and shown, its start message answered.</summary>
+	''' <summary>The Designer's main window, started once and shown, its start message answered and its state as first shown taken.</summary>
 	Public Function Designer() As frmDesigner
 		If main Is Nothing Then
 			Dim shown As New ManualResetEvent(False)
 			Dim t As New Thread(Sub()
 				Answer(Sub(f) StartMessage = MessageText(f))
 				main = frmDesigner.DefInstance
-				AddHandler main.Shown, Sub() shown.Set()
+				AddHandler main.Shown, Sub()
+					Try
+						StartState = StartAndPagesTests.State(main)
+					Catch e As Exception
+						StartState = e.ToString()
+					End Try
+					shown.Set()
+				End Sub
 				Application.Run(main)
 			End Sub)
 			t.IsBackground = True
