@@ -726,6 +726,7 @@ Friend Class frmDesigner
 	Public Sub mnuOptionsSetup_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOptionsSetup.Click
 		On Error Resume Next
 		frmOptions.DefInstance.ShowDialog()
+		frmOptions.DefInstance.Dispose()
 	End Sub
 	
 	Private Sub ViewPro1_DragAndDropMouseUp(ByVal eventSender As System.Object, ByVal eventArgs As AxVIEWPR32Lib._DViewProEvents_DragAndDropMouseUpEvent) Handles ViewPro1.DragAndDropMouseUp
@@ -941,6 +942,7 @@ Friend Class frmDesigner
 						If S <> "" Then
 							frmEdit.DefInstance.ObjName = S
 							frmEdit.DefInstance.ShowDialog()
+							frmEdit.DefInstance.Dispose()
 						End If
 					End If
 				End If

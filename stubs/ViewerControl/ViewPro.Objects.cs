@@ -268,12 +268,12 @@ namespace ViewerStandIn
 
         public short EnumerateFonts(int style)
         {
-            foreach (FontFamily family in FontFamily.Families)
+            string[] names = FontFamily.Families.Select(family => family.Name).Distinct().ToArray();
+            foreach (string name in names)
             {
-                string name = family.Name;
                 Raise(s => s.NewFont(name));
             }
-            return (short)FontFamily.Families.Length;
+            return (short)names.Length;
         }
 
         /// <summary>The text between the first token1 and the next token2, or "".</summary>

@@ -197,7 +197,7 @@ Public Class ObjectTests
 	<Fact>
 	Public Sub ChoosingAFontWritesItIntoTheAttributesOrReplacesTheOneThere()
 		Dim f As frmDesigner = Designer()
-		Dim fonts As New List(Of String)
+		Dim fonts As New List(Of String), again As New List(Of String)
 		Dim attributes As New List(Of String)
 		Run(Sub()
 			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
@@ -214,7 +214,12 @@ Public Class ObjectTests
 			Events().MouseEvent(5, 1, 1440, 1440)
 			f.ViewPro1.GetObjectInfo("txtObject1")
 			attributes.Add(f.ViewPro1.String2)
+			' Opened again, it is a fresh dialog that lists each font once.
+			Answer(Sub(dialog) again.AddRange(CType(dialog, frmEdit).lstFont.Items.Cast(Of String)()))
+			Events().MouseEvent(5, 1, 1440, 1440)
 		End Sub)
+		Assert.Equal(fonts.Distinct(), fonts)
+		Assert.Equal(fonts, again)
 		Assert.Subset(New HashSet(Of String)(fonts), New HashSet(Of String)(Drawing.FontFamily.Families.Select(Function(family) family.Name)))
 		Const written As String = "FontSize=10;FontBold=0; ForeColor=RGB(0,0,0);FontName=15;ObjectFontName="""
 		Assert.Equal({written & fonts(0) & """", written & fonts(1) & """", written & fonts(1) & """"}, attributes)

@@ -71,72 +71,62 @@ Public Class StartAndPagesTests
 		End Sub)
 	End Sub
 
+	''' <summary>Opens Options > Page Settings and answers the dialog with the step.</summary>
+	Private Shared Sub PageSettings(ByVal f As frmDesigner, ByVal answerStep As Action(Of frmOptions))
+		Answer(Sub(dialog) answerStep(CType(dialog, frmOptions)))
+		f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
+	End Sub
+
 	<Fact>
 	Public Sub PageSettingsShowWhatIsInForceApplyOnOkAndChangeNothingOnCancel()
 		Dim f As frmDesigner = Designer()
-		Dim shown As String = ""
-		Run(Sub()
-			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
-			Answer(Sub(dialog)
-				Dim o As frmOptions = CType(dialog, frmOptions)
-				shown = String.Join(" ", o.chkGrid.Checked, o.optOrientation(0).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible)
-				o.chkGrid.Checked = False
-				o.optOrientation(1).Checked = True
-				o.lstPageSize.SelectedIndex = 13
-				o.txtPageWidth.Text = "14400"
-				o.txtPageHeight.Text = "10080"
-				o.cmdOK.PerformClick()
-			End Sub)
-			f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
-		End Sub)
+		Dim seen As New List(Of String)
+		Dim page = Function() String.Join(" ", f.ShowGrid, f.ViewPro1.Orientation, f.ViewPro1.PageSize, f.ViewPro1.PageWidth, f.ViewPro1.PageHeight, GridPixels(f) > 0)
 		Try
-			Assert.Equal("True True 0 False", shown)
 			Run(Sub()
-				Assert.Equal(0, f.ShowGrid)
-				Assert.Equal(VIEWPR32Lib.enumOrientation.Landscape, f.ViewPro1.Orientation)
-				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperCustomSize, f.ViewPro1.PageSize)
-				Assert.Equal(14400, f.ViewPro1.PageWidth)
-				Assert.Equal(10080, f.ViewPro1.PageHeight)
-				Assert.Equal(0, GridPixels(f))
-				Answer(Sub(dialog)
-					Dim o As frmOptions = CType(dialog, frmOptions)
-					shown = String.Join(" ", o.optOrientation(1).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible, o.txtPageWidth.Text)
+				f.mnuFileNew_Click(Nothing, EventArgs.Empty)
+				PageSettings(f, Sub(o)
+					seen.Add(String.Join(" ", o.chkGrid.Checked, o.optOrientation(0).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible))
+					o.chkGrid.Checked = False
+					o.optOrientation(1).Checked = True
+					o.lstPageSize.SelectedIndex = 13
+					o.txtPageWidth.Text = "14400"
+					o.txtPageHeight.Text = "10080"
+					o.cmdOK.PerformClick()
+				End Sub)
+				seen.Add(page())
+				' Opened again, it is a fresh dialog: the 14 sizes, the custom size in force.
+				PageSettings(f, Sub(o)
+					seen.Add(String.Join(" ", o.lstPageSize.Items.Count, o.optOrientation(1).Checked, o.lstPageSize.SelectedIndex, o.txtPageWidth.Visible, o.txtPageWidth.Text))
 					o.chkGrid.Checked = True
 					o.lstPageSize.SelectedIndex = 0
 					o.cmdCancel.PerformClick()
 				End Sub)
-				f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
-				Assert.Equal("True 13 True 14400", shown)
-				Assert.Equal(0, f.ShowGrid)
-				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperCustomSize, f.ViewPro1.PageSize)
+				seen.Add(page())
+				PageSettings(f, Sub(o)
+					o.lstPageSize.SelectedIndex = 8
+					o.cmdOK.PerformClick()
+				End Sub)
+				seen.Add(page())
+				' Letter, picked from the list as a person reads it.
+				PageSettings(f, Sub(o)
+					o.chkGrid.Checked = True
+					o.optOrientation(0).Checked = True
+					o.lstPageSize.SelectedIndex = o.lstPageSize.Items.Cast(Of String)().ToList().LastIndexOf("1 - Letter, 8 1/2 x 11 in.")
+					o.cmdOK.PerformClick()
+				End Sub)
+				seen.Add(page())
 			End Sub)
+			Assert.Equal({"True True 0 False", "0 Landscape PaperCustomSize 14400 10080 False",
+				"14 True 13 True 14400", "0 Landscape PaperCustomSize 14400 10080 False",
+				"0 Landscape PaperA4 16838 11906 False", "1 Portrait PaperLetter 12240 15840 True"}, seen)
 		Finally
 			Run(Sub()
 				f.ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
 				f.ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperLetter
+				f.ShowGrid = 1
 			End Sub)
 		End Try
-	End Sub
-
-	<Fact>
-	Public Sub PageSizeFollowsTheListAndLandscapeSwapsWidthAndHeight()
-		Dim f As frmDesigner = Designer()
-		Run(Sub()
-			Answer(Sub(dialog)
-				Dim o As frmOptions = CType(dialog, frmOptions)
-				o.optOrientation(1).Checked = True
-				o.lstPageSize.SelectedIndex = 8
-				o.cmdOK.PerformClick()
-			End Sub)
-			f.mnuOptionsSetup_Click(Nothing, EventArgs.Empty)
-			Try
-				Assert.Equal(VIEWPR32Lib.enumPageSize.PaperA4, f.ViewPro1.PageSize)
-				Assert.Equal({16838, 11906}, {f.ViewPro1.PageWidth, f.ViewPro1.PageHeight})
-			Finally
-				f.ViewPro1.Orientation = VIEWPR32Lib.enumOrientation.Portrait
-				f.ViewPro1.PageSize = VIEWPR32Lib.enumPageSize.PaperLetter
-			End Try
-		End Sub)
 	End Sub
 
 	<Fact>

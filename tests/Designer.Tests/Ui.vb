@@ -109,10 +109,6 @@ Public Class DesignerSession
 	Implements ICollectionFixture(Of DesignerSession), IDisposable
 
 	Public Sub Dispose() Implements IDisposable.Dispose
-		Run(Sub()
-			frmEdit.DefInstance.Dispose()
-			frmOptions.DefInstance.Dispose()
-			Designer().Dispose()
-		End Sub)
+		Run(Sub() Designer().Dispose())
 	End Sub
 End Class
