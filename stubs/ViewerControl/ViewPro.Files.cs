@@ -70,14 +70,15 @@ namespace ViewerStandIn
     {
         private const string DocumentHeader = "# VPA object document";
 
-        /// <summary>Open (-1) or save (0) dialog; the filter is "desc | pattern;|...||". Nonzero when a file was chosen, its path in String.</summary>
+        /// <summary>Open (-1) or save (0) dialog; the filter is "desc | pattern;|...||"; a name saved without an extension gets ext.
+        /// Nonzero when a file was chosen, its path in String.</summary>
         public short ShowFileDialog(int open, string ext, string fileName, string filter)
         {
             string[] parts = (filter ?? "").TrimEnd('|').Split('|').Select(p => p.Trim().TrimEnd(';')).ToArray();
             using (FileDialog dialog = open != 0 ? (FileDialog)new OpenFileDialog() : new SaveFileDialog())
             {
                 dialog.Filter = string.Join("|", parts);
-                dialog.DefaultExt = ext;
+                dialog.AddExtension = false;
                 dialog.FileName = fileName;
                 if (!string.IsNullOrEmpty(FilePath))
                 {
@@ -87,7 +88,7 @@ namespace ViewerStandIn
                 {
                     return 0;
                 }
-                String = dialog.FileName;
+                String = open == 0 && !Path.HasExtension(dialog.FileName) ? dialog.FileName + "." + ext : dialog.FileName;
                 return 1;
             }
         }
@@ -207,8 +208,10 @@ namespace ViewerStandIn
                 }
                 print.PrintPage += (sender, e) =>
                 {
-                    e.Graphics.PageUnit = GraphicsUnit.Display;
-                    e.Graphics.ScaleTransform(100f / Inch, 100f / Inch);
+                    // One Graphics may serve the whole job: each page starts from no transform, in points.
+                    e.Graphics.ResetTransform();
+                    e.Graphics.PageUnit = GraphicsUnit.Point;
+                    e.Graphics.ScaleTransform(72f / Inch, 72f / Inch);
                     PageRenderer.Draw(e.Graphics, document[next - 1]);
                     e.HasMorePages = ++next <= last;
                 };

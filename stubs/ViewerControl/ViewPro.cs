@@ -190,10 +190,21 @@ namespace ViewerStandIn
             set { if (Landscape) customWidth = value; else customHeight = value; }
         }
 
-        /// <summary>A path as the Designer writes it (Windows separators) for this machine.</summary>
+        /// <summary>A path as the Designer writes it (Windows separators, any case) for this machine: a part that
+        /// is not there as written is the existing folder or file whose name matches it ignoring case, as on Windows.</summary>
         internal static string LocalPath(string path)
         {
-            return (path ?? "").Replace('\\', Path.DirectorySeparatorChar);
+            path = (path ?? "").Replace('\\', Path.DirectorySeparatorChar);
+            if (path == "" || File.Exists(path) || Directory.Exists(path))
+            {
+                return path;
+            }
+            string folder = LocalPath(Path.GetDirectoryName(path)), name = Path.GetFileName(path);
+            string look = folder == "" ? "." : folder;
+            string match = Directory.Exists(look)
+                ? Directory.EnumerateFileSystemEntries(look).Select(Path.GetFileName).FirstOrDefault(n => string.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+                : null;
+            return Path.Combine(folder, match ?? name);
         }
 
         // Object pages.

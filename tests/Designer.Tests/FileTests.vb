@@ -151,6 +151,8 @@ Public Class FileTests
 	Public Sub CurrentPageIsSavedAsAnEnhancedMetafileWithoutTheGrid()
 		Dim f As frmDesigner = Designer()
 		Dim suggested As String = Nothing
+		' The Designer lower-cases the path; the folder's name has capitals, as Windows allows.
+		Dim exports As String = Directory.CreateDirectory(Path.Combine(folder, "Exports")).FullName
 		Run(Sub()
 			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
 			f.mnuEditAddPage_Click(Nothing, EventArgs.Empty)
@@ -158,12 +160,12 @@ Public Class FileTests
 			Drop(f, 8, 1440, 1440)
 			Answer(Sub(dialog)
 				suggested = CType(Field(dialog, "owner"), FileDialog).FileName
-				ChooseFile(dialog, Path.Combine(folder, "Page.TXT"))
+				ChooseFile(dialog, Path.Combine(exports, "Page3Export"))
 			End Sub)
 			f.mnuFileSaveAsMetafile_Click(Nothing, EventArgs.Empty)
 		End Sub)
 		Assert.Equal("page3.emf", suggested)
-		Dim file As String = Path.Combine(folder, "page.txt.emf")
+		Dim file As String = Path.Combine(exports, "page3export.emf")
 		Using picture As Image = Image.FromFile(file)
 			Assert.Equal(ImageFormat.Emf, picture.RawFormat)
 			Assert.InRange(picture.Width * 1440 / picture.HorizontalResolution, 12200, 12300)
@@ -174,17 +176,25 @@ Public Class FileTests
 	End Sub
 
 	<Fact>
-	Public Sub PrintPrintsEveryPageAfterThePrintDialogAndShowsTheSamePageAgain()
+	Public Sub PrintPrintsEveryPageAtItsSizeAfterThePrintDialogAndShowsTheSamePageAgain()
 		Dim f As frmDesigner = Designer()
 		Dim output As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
 		Dim before As String() = If(Directory.Exists(output), Directory.GetFiles(output), New String() {})
+		Dim asked As Boolean = False
 		Run(Sub()
 			TwoPages(f)
+			f.cboPage.SelectedIndex = 1
+			Drop(f, 8, 2880, 4320)
 			f.mnuEditAddPage_Click(Nothing, EventArgs.Empty)
 			Drop(f, 9, 1440, 1440)
 			f.cboPage.SelectedIndex = 1
-			Answer(Sub(dialog) CType(Field(Field(dialog, "owner"), "accept_button"), Button).PerformClick())
-			f.mnuFilePrint_Click(Nothing, EventArgs.Empty)
+			Using Answer(Sub(dialog)
+				asked = True
+				CType(Field(Field(dialog, "owner"), "accept_button"), Button).PerformClick()
+			End Sub)
+				f.mnuFilePrint_Click(Nothing, EventArgs.Empty)
+			End Using
+			Assert.True(asked)
 			Assert.Equal(2, f.ViewPro1.ObjectPageIndex)
 			Assert.Equal(1, f.ViewPro1.GetObjectIndex("tblObject1"))
 			Assert.Equal(1, f.ViewPro1.TotalPages)
@@ -200,5 +210,20 @@ Public Class FileTests
 		Threading.Thread.Sleep(1000)
 		Dim pdf As String = IO.File.ReadAllText(printed, System.Text.Encoding.ASCII)
 		Assert.Equal(3, Regex.Matches(pdf, "/Type\s*/Page\b(?!s)").Count)
+		' Page 2 at 72 dots an inch, a dot a point: the rectangle below the table is an inch square, two inches right and three down.
+		Dim png As String = Path.Combine(folder, "page2.png")
+		Using gs As Process = Process.Start("gs", String.Format("-q -dNOPAUSE -dBATCH -sDEVICE=png16m -r72 -dFirstPage=2 -dLastPage=2 -sOutputFile=""{0}"" ""{1}""", png, printed))
+			gs.WaitForExit()
+		End Using
+		Dim inked As New List(Of Point)
+		Using page As New Bitmap(png)
+			For y As Integer = 150 To page.Height - 1
+				For x As Integer = 0 To page.Width - 1
+					If page.GetPixel(x, y).GetBrightness() < 0.5 Then inked.Add(New Point(x, y))
+				Next
+			Next
+		End Using
+		Dim box As Integer() = {inked.Min(Function(p) p.X), inked.Max(Function(p) p.X), inked.Min(Function(p) p.Y), inked.Max(Function(p) p.Y)}
+		Assert.All({144, 216, 216, 288}.Zip(box, Function(expected, actual) actual - expected), Sub(off) Assert.InRange(off, -1, 1))
 	End Sub
 End Class

@@ -60,7 +60,7 @@ Public Class ObjectTests
 		Dim f As frmDesigner = Designer()
 		Dim folder As String = Path.Combine(Path.GetTempPath(), "designer-pictures-" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(folder)
-		Dim jpg As String = Path.Combine(folder, "photo.jpg"), png As String = Path.Combine(folder, "drawing.png")
+		Dim jpg As String = Path.Combine(folder, "photo.jpg"), png As String = Path.Combine(folder, "Drawing.PNG")
 		Using b As New Bitmap(40, 20)
 			b.Save(jpg, ImageFormat.Jpeg)
 			b.Save(png, ImageFormat.Png)
