@@ -44,8 +44,15 @@ namespace ViewerStandIn
             return int.TryParse(value, out ole) ? ColorTranslator.FromOle(ole) : fallback;
         }
 
+        /// <summary>The box an object covers; a table's is its rows and columns as drawn.</summary>
         public static Rectangle Bounds(PageObject o)
         {
+            string[] rows = o.Type == 5 || o.Type == 6 ? TableRows(o) : new string[0];
+            if (rows.Length > 0)
+            {
+                int[] widths = ColumnWidths(o);
+                return new Rectangle(o.X, o.Y, rows.Max(row => row.Split('|').Select((cell, c) => ColumnWidth(widths, c)).Sum()), rows.Length * RowHeight(o, rows));
+            }
             return Rectangle.FromLTRB(Math.Min(o.X, o.X + o.W), Math.Min(o.Y, o.Y + o.H), Math.Max(o.X, o.X + o.W), Math.Max(o.Y, o.Y + o.H));
         }
 
@@ -90,11 +97,31 @@ namespace ViewerStandIn
             }
         }
 
+        private static string[] TableRows(PageObject o)
+        {
+            return o.Data.Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries);
+        }
+
+        private static int[] ColumnWidths(PageObject o)
+        {
+            return o.Fmt.Split('|').Select(w => int.TryParse(w.Trim(), out int n) ? n : 0).ToArray();
+        }
+
+        private static int ColumnWidth(int[] widths, int c)
+        {
+            return c < widths.Length && widths[c] > 0 ? widths[c] : Inch;
+        }
+
+        private static int RowHeight(PageObject o, string[] rows)
+        {
+            return Math.Max(o.H / rows.Length, 240);
+        }
+
         private static void DrawTable(Graphics g, PageObject o, Pen pen)
         {
-            string[] rows = o.Data.Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries);
-            int[] widths = o.Fmt.Split('|').Select(w => int.TryParse(w.Trim(), out int n) ? n : 0).ToArray();
-            int rowHeight = rows.Length == 0 ? 0 : Math.Max(o.H / rows.Length, 240);
+            string[] rows = TableRows(o);
+            int[] widths = ColumnWidths(o);
+            int rowHeight = rows.Length == 0 ? 0 : RowHeight(o, rows);
             bool border = Attribute(o.Attrib, "ObjectBorderStyle") != "0";
             for (int r = 0; r < rows.Length; r++)
             {
@@ -102,7 +129,7 @@ namespace ViewerStandIn
                 int x = o.X;
                 for (int c = 0; c < cells.Length; c++)
                 {
-                    int w = c < widths.Length && widths[c] > 0 ? widths[c] : Inch;
+                    int w = ColumnWidth(widths, c);
                     PageObject cell = new PageObject { X = x + 40, Y = o.Y + r * rowHeight + 20, W = w - 80, H = rowHeight - 40, Attrib = o.AttribAfter, AttribAfter = o.Attrib };
                     DrawText(g, cell, cells[c], false);
                     if (border)

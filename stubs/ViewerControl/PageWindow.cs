@@ -21,6 +21,7 @@ namespace ViewerStandIn
             AutoScroll = true;
             DoubleBuffered = true;
             TabStop = true;
+            AllowDrop = true;
         }
 
         private float dpi;
@@ -70,7 +71,7 @@ namespace ViewerStandIn
         }
 
         /// <summary>A window point in page twips.</summary>
-        internal Point ToPage(Point p)
+        private Point ToPage(Point p)
         {
             float scale = PixelsPerTwip;
             PointF o = Origin(scale);
@@ -79,6 +80,35 @@ namespace ViewerStandIn
 
         private Point pressedAt;
         private bool dragging;
+
+        /// <summary>The control that has the mouse (the one pressed), or null.</summary>
+        private static Control Pressed(Control parent)
+        {
+            return parent.Controls.Cast<Control>().Select(c => c.Capture ? c : Pressed(c)).FirstOrDefault(c => c != null);
+        }
+
+        /// <summary>Drags from the pressed control, as a control's drag does, until the release. Dropped on this
+        /// window, DragAndDropMouseUp follows from OnDragDrop; dropped elsewhere, it follows here with flag 0.</summary>
+        internal void StartDrop()
+        {
+            if ((Pressed(FindForm()) ?? this).DoDragDrop(viewer, DragDropEffects.Copy) == DragDropEffects.None)
+            {
+                viewer.Raise(s => s.DragAndDropMouseUp(0, 0, 0));
+            }
+        }
+
+        protected override void OnDragEnter(DragEventArgs e)
+        {
+            e.Effect = DragDropEffects.Copy;
+        }
+
+        /// <summary>Raises DragAndDropMouseUp: flag 1 with page twips over the page, else 0.</summary>
+        protected override void OnDragDrop(DragEventArgs e)
+        {
+            Point at = ToPage(PointToClient(new Point(e.X, e.Y)));
+            bool over = at.X >= 0 && at.Y >= 0 && at.X <= viewer.PageWidth && at.Y <= viewer.PageHeight;
+            viewer.Raise(s => s.DragAndDropMouseUp((short)(over ? 1 : 0), over ? at.X : 0, over ? at.Y : 0));
+        }
 
         /// <summary>The topmost object under a page point, or null.</summary>
         private PageObject HitTest(Point page)

@@ -5,7 +5,6 @@ using System.Drawing;
 using System.Drawing.Imaging;
 using System.IO;
 using System.Linq;
-using System.Windows.Forms;
 
 namespace ViewerStandIn
 {
@@ -294,28 +293,10 @@ namespace ViewerStandIn
             return input.Replace(find, replacement);
         }
 
-        // Dragging an entry of the object list onto the page.
-        private Timer dragTimer;
-
-        /// <summary>Follows the pressed mouse until it is released, then raises DragAndDropMouseUp: flag 1 with page twips over the page.</summary>
+        /// <summary>Drags from the pressed control onto the page window (PageWindow.StartDrop).</summary>
         public int StartDragAndDrop(int instance, string cursorName)
         {
-            dragTimer?.Dispose();
-            dragTimer = new Timer { Interval = 20 };
-            dragTimer.Tick += (sender, e) =>
-            {
-                if (Control.MouseButtons != MouseButtons.None)
-                {
-                    return;
-                }
-                dragTimer.Dispose();
-                dragTimer = null;
-                Point p = window.PointToClient(Control.MousePosition);
-                Point page = window.ToPage(p);
-                bool over = window.ClientRectangle.Contains(p) && page.X >= 0 && page.Y >= 0 && page.X <= PageWidth && page.Y <= PageHeight;
-                Raise(s => s.DragAndDropMouseUp((short)(over ? 1 : 0), over ? page.X : 0, over ? page.Y : 0));
-            };
-            dragTimer.Start();
+            window.StartDrop();
             return 1;
         }
     }

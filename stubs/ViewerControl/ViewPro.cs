@@ -295,7 +295,6 @@ namespace ViewerStandIn
             {
                 return 0;
             }
-            SaveUndo();
             o.X = x;
             return 1;
         }
@@ -307,7 +306,6 @@ namespace ViewerStandIn
             {
                 return 0;
             }
-            SaveUndo();
             o.Y = y;
             return 1;
         }

@@ -101,14 +101,17 @@ Public Class ObjectTests
 	Public Sub ClickSelectsCtrlClickAddsDragMovesAndKeysShiftTheSelection()
 		Dim f As frmDesigner = Designer()
 		Dim list, page As Point
+		Dim below As Integer
 		Run(Sub()
 			f.mnuFileNew_Click(Nothing, EventArgs.Empty)
 			Dim item As Rectangle = f.lstObject.GetItemRectangle(8)
 			list = f.lstObject.PointToScreen(New Point(item.X + 10, item.Y + item.Height \ 2))
+			below = item.Height
 			page = f.ViewPro1.PointToScreen(New Point(f.ViewPro1.Width \ 2 - 100, f.ViewPro1.Height \ 2))
 		End Sub)
+		' Each drag crosses the next entry (Circle) on its way: the kind pressed is dropped.
 		For Each dx As Integer In {0, 150}
-			Xdotool(String.Format("mousemove {0} {1} mousedown 1 mousemove {2} {3} mousemove {4} {3} mouseup 1", list.X, list.Y, page.X, page.Y, page.X + dx))
+			Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.2 mousemove {0} {5} sleep 0.2 mousemove {2} {3} sleep 0.2 mousemove {4} {3} sleep 0.2 mouseup 1", list.X, list.Y, page.X, page.Y, page.X + dx, list.Y + below))
 		Next
 		Dim before As New List(Of String)
 		Run(Sub()
@@ -261,6 +264,13 @@ Public Class ObjectTests
 			f.ViewPro1.SelectObject("cirObject4")
 			f.mnuEditBack_Click(Nothing, EventArgs.Empty)
 			Assert.Equal(1, f.ViewPro1.GetObjectIndex("cirObject4"))
+
+			' One Undo takes back a paste.
+			f.mnuEditCopy_Click(Nothing, EventArgs.Empty)
+			f.mnuEditPaste_Click(Nothing, EventArgs.Empty)
+			Assert.Equal(5, f.ViewPro1.GetObjectIndex("cirObject5"))
+			f.mnuEditUndo_Click(Nothing, EventArgs.Empty)
+			Assert.Equal({4, 0}, {f.ViewPro1.GetObjectCount(), f.ViewPro1.GetObjectIndex("cirObject5")})
 		End Sub)
 	End Sub
 
