@@ -103,6 +103,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // This is captured before any removal. After RemoveAt it is one more than Count,
                 // so numSinks > 1 means other sinks remain.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -181,6 +185,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Finds the first sink whose m_KeyEventDelegate equals handler. numSinks is the
                 // count before removal.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -249,6 +257,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Only sinks with a non-null m_MouseSelectDelegate can match, and at most one is
                 // removed per call.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -317,6 +329,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // This is the count before removal, compared below to tell whether other sinks
                 // still need the connection point.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -384,6 +400,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Matches m_NewFontDelegate by delegate equality. An unknown handler leaves
                 // everything unchanged.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -452,6 +472,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Scans for the first sink holding an equal DragAndDropMouseUp delegate.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -518,6 +542,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes at most one sink whose m_UpdateDocumentDelegate equals handler.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -584,6 +612,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // numSinks is taken before RemoveAt, so numSinks > 1 below means others remain.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -650,6 +682,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Only the first sink whose NewObject delegate equals handler is removed.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -715,6 +751,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Matches on m_PrintDialogAfterDelegate. Sinks for other events carry null here
                 // and are skipped.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -781,6 +821,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes the first sink whose PrintAbort delegate equals handler, then stops
                 // scanning.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -847,6 +891,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // numSinks is the count before removal and drives the keep-or-release decision
                 // below.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -914,6 +962,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Matches m_ScriptMessageDelegate by delegate equality. At most one sink is
                 // removed.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -980,6 +1032,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Scans for the first sink holding an equal NewTableCellRTF delegate.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1045,6 +1101,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Only sinks with a non-null m_NewLineRTFDelegate are candidates.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1110,6 +1170,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes at most one sink whose NewPageAfter delegate equals handler.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1176,6 +1240,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // The count before removal tells whether other sinks still use the connection
                 // point.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -1242,6 +1310,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Matches m_MouseEventDelegate by delegate equality. An unmatched handler changes
                 // nothing.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -1308,6 +1380,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes the first matching NewPrintPageAfter sink and stops.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1373,6 +1449,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Only sinks whose m_NewPrintPageDelegate equals handler can match.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1438,6 +1518,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // numSinks is taken before RemoveAt, so the check below counts the removed sink
                 // too.
                 int numSinks = this.m_aEventSinkHelpers.Count;
@@ -1505,6 +1589,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes at most one sink whose NewPrintJob delegate equals handler.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1570,6 +1658,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Matches on m_NewPolyPointDelegate, and sinks for other events are skipped.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1635,6 +1727,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Scans for the first sink holding an equal NewTableCell delegate.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1700,6 +1796,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // The count before removal decides whether the connection point is kept.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1765,6 +1865,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Removes the first sink whose m_NewParagraphLineDelegate equals handler.
                 int numSinks = this.m_aEventSinkHelpers.Count;
                 int index = 0;
@@ -1831,6 +1935,10 @@ namespace VIEWPR32Lib
             System.Threading.Monitor.Enter(this);
             try
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 // Only sinks with an equal, non-null m_ErrorDelegate match, and at most one is
                 // removed.
                 int numSinks = this.m_aEventSinkHelpers.Count;
