@@ -656,6 +656,8 @@ Friend Class frmDesigner
 		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 		ViewPro1.StoreCurrentPageObjects()
 		ViewPro1.SaveObjectDocument(F)
+		ReportFile = F
+		Me.Text = PROGRAM_NAME & " - [" & F & "]"
 		Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	

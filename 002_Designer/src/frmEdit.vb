@@ -65,8 +65,7 @@ Friend Class frmEdit
     End Sub
 	
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        ' With errors resumed, a failing ModifyObject does not stop UpdateDoc or Close from
-        ' running.
+        ' Errors are resumed; one from ModifyObject is shown and keeps the dialog open.
         On Error Resume Next
         Dim fieldType, colorScheme As Integer
         fieldType = 125
@@ -81,6 +80,10 @@ Friend Class frmEdit
         ' Val reads leading digits and gives 0 for non-numeric text, so "12abc" becomes 12 and ""
         ' becomes 0.
         vp.ModifyObject(txtName.Text, Val(txtX.Text), Val(txtY.Text), Val(txtW.Text), Val(txtH.Text), txtData.Text, txtFmt.Text, txtAttrib.Text, txtAttribAfter.Text, fieldType, colorScheme)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description)
+            Exit Sub
+        End If
         vp.UpdateDoc()
         Me.Close()
     End Sub
@@ -235,10 +238,9 @@ Friend Class frmEdit
         Else
             'replace
             If f <> t Then
-                ' The old name passes through "_" before becoming f, so any "_" already in the
-                ' attributes also becomes f.
-                n = vp.ReplaceStr(n, t, "_")
-                txtAttrib.Text = vp.ReplaceStr(n, "_", f)
+                ' Only the quoted old name becomes the quoted f; the rest of the attributes stays.
+                n = vp.ReplaceStr(n, """" & t & """", """" & f & """")
+                txtAttrib.Text = n
             End If
         End If
     End Sub
