@@ -37,9 +37,6 @@ Friend Class frmDesigner
 	
 	Private Const PROGRAM_NAME As String = "SelvaNex Report Designer"
 	
-	Private sp As System.Security.Permissions.SecurityPermissionAttribute
-	Private f As New System.Security.Permissions.FileIOPermission(System.Security.Permissions.PermissionState.None)
-	
 	Dim INCH As Integer
 	Dim sFilter As String
 	
@@ -208,7 +205,7 @@ Friend Class frmDesigner
 		ViewPro1.ObjectEdit = True
 		' 32 Or 128 = 160, so the edit-box info becomes "160,0,0,720,720", with 720 twips being
 		' half an inch.
-		sEditBoxInfo = CStr(CLng("" & 32) Or 128)
+		sEditBoxInfo = CStr(32 Or 128)
 		ViewPro1.SetEditBoxInfo(sEditBoxInfo & ",0,0," & 0.5 * INCH & "," & 0.5 * INCH)
 		ViewPro1.SetShiftDistance(0, 0)
 		ViewPro1.PageAdvance = 0
@@ -217,19 +214,19 @@ Friend Class frmDesigner
 		ViewPro1.MouseZoom = False
 		ViewPro1.MouseScroll = False
 		ViewPro1.EditBoxColor = System.Drawing.ColorTranslator.FromOle(RGB(128, 128, 128))
-		ViewPro1.ObjectBorderStyle = 0
+		ViewPro1.ObjectBorderStyle = VIEWPR32Lib.enumObjectBorderStyle.None
 		ViewPro1.ObjectBorderColor = System.Drawing.ColorTranslator.FromOle(RGB(0, 0, 0))
 		ViewPro1.ObjectBKColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 255, 255))
-		ViewPro1.BackgroundMode = 1
+		ViewPro1.BackgroundMode = VIEWPR32Lib.enumBackgroundMode.TransparentBkMode
 		ViewPro1.PenStyle = VIEWPR32Lib.enumPenStyle.Solid
-		ViewPro1.FillStyle = 0
+		ViewPro1.FillStyle = VIEWPR32Lib.enumFillStyle.Transparent
 		ViewPro1.FilePath = GetPath()
 		ViewPro1.GridHorz = 15
 		ViewPro1.GridVert = 20
 		
 		' A nonzero ShowGrid makes the document redraw include the grid.
 		ShowGrid = 1
-		DefaultFontName = 1
+		DefaultFontName = VIEWPR32Lib.enumFontName.FontArial
 		DefaultFontSize = 10
 		DefaultFontBold = 0
 		ViewPro1.Font = FontChangeName(ViewPro1.Font, DefaultFontName)
@@ -324,13 +321,9 @@ Friend Class frmDesigner
 	End Sub
 	
 	Private Sub lstObject_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lstObject.MouseDown
-		Dim Button As Short = eventArgs.Button \ &H100000
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-		Dim X As Single = PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = PixelsToTwipsY(eventArgs.Y)
 		On Error Resume Next
 		ViewPro1.ObjectEdit = True
-		ViewPro1.StartDragAndDrop((0), "")
+		ViewPro1.StartDragAndDrop(0, "")
 	End Sub
 	
 	Public Sub mnuEditAddPage_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEditAddPage.Popup
@@ -365,7 +358,7 @@ Friend Class frmDesigner
 		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 		' Order 1 sends the object to the back, and the object count brings it to the front. Both
 		' need exactly one selected object.
-		ViewPro1.SetObjectOrder((ViewPro1.GetSelectedObject()), 1)
+		ViewPro1.SetObjectOrder(ViewPro1.GetSelectedObject(), 1)
 		Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	
@@ -382,7 +375,7 @@ Friend Class frmDesigner
 		' The copy buffer is emptied first, so a paste holds only the latest selection. Stored
 		' names run "storedObj_1" to "storedObj_n".
 		For i = 1 To nCount
-			ViewPro1.StoreMemObject((ViewPro1.GetArrayItem(i)), "storedObj_" & i)
+			ViewPro1.StoreMemObject(ViewPro1.GetArrayItem(i), "storedObj_" & i)
 		Next 
 	End Sub
 	
@@ -434,7 +427,7 @@ Friend Class frmDesigner
 		End If
 		
 		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-		ViewPro1.SetObjectOrder((ViewPro1.GetSelectedObject()), ViewPro1.GetObjectCount())
+		ViewPro1.SetObjectOrder(ViewPro1.GetSelectedObject(), ViewPro1.GetObjectCount())
 		Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	
@@ -454,13 +447,13 @@ Friend Class frmDesigner
 		ViewPro1.SelectObject("")
 		nCount = ViewPro1.GetMemObjectCount()
 		For i = 1 To nCount
-			sName = ViewPro1.GetMemObjectName(CShort(i))
-			nType = ViewPro1.GetMemObjectInfo(CStr(sName))
+			sName = ViewPro1.GetMemObjectName(i)
+			nType = ViewPro1.GetMemObjectInfo(sName)
 			' Each pasted object gets a fresh name so it never collides with its source.
 			sNewName = GetUniqueObjectName(ViewPro1, nType)
 			nX = ViewPro1.X
 			nY = ViewPro1.Y
-			ViewPro1.LoadMemObject(CStr(sName), CStr(sNewName))
+			ViewPro1.LoadMemObject(sName, sNewName)
 			' Places the copy 0.1 inch (144 twips) right of and below the viewer's X and Y.
 			ViewPro1.SetObjectX(sNewName, CInt(nX + 0.1 * INCH))
 			ViewPro1.SetObjectY(sNewName, CInt(nY + 0.1 * INCH))
@@ -774,20 +767,17 @@ Friend Class frmDesigner
 		sAttrib = "FontSize=" & DefaultFontSize & ";FontBold=" & DefaultFontBold & "; ForeColor=RGB(0,0,0)"
 		sTextAttrib = sAttrib
 		
-		' These cases use the raw type numbers rather than the constants: 1 text, 2 paragraph, 4
-		' TextRTF, 5 table, 6 TableRTF, 7 picture, 11 ellipse, 16 PolyObject. If a constant value
-		' changes, these must change with it.
 		Select Case nType
-			Case 1
+			Case OBJECT_TEXT
 				sContent = "Your text here"
 				
-			Case 2
+			Case OBJECT_PARAGRAPH
 				sContent = "Your paragraph text here"
 				
-			Case 4
+			Case OBJECT_TEXTRTF
 				sContent = "Your RTF text here"
 				
-			Case 5
+			Case OBJECT_TABLERTF0
 				' Rows end with ";" and cells are split by "|". The three 1440-twip widths in
 				' sSubAttrib give one inch per column, so the cell count per row must match the
 				' width count.
@@ -797,12 +787,12 @@ Friend Class frmDesigner
 				' AddObject through sTextAttrib, which was copied before this.
 				sAttrib = "ObjectBorderStyle=1"
 				
-			Case 6
+			Case OBJECT_TABLERTF
 				sContent = "\qc\ul Header1|\qc\ul Header2|\qc\ul Header3;col1|col2|col3;"
 				sSubAttrib = "1440|1440|1440"
 				sAttrib = "ObjectBorderStyle=1"
 				
-			Case 7
+			Case OBJECT_PICTURE
 				nWidth = 2 * INCH
 				nHeight = 2 * INCH
 				If ViewPro1.ShowFileDialog(-1, "bmp", "", sFilter) = 0 Then Exit Sub
@@ -824,10 +814,10 @@ Friend Class frmDesigner
 				End If
 				Cursor.Current = System.Windows.Forms.Cursors.Default
 				
-			Case 11
+			Case OBJECT_ELLIPSE
 				nWidth = 2 * INCH
 				
-			Case 16
+			Case OBJECT_POLYOBJECT
 				nWidth = 1 * INCH
 				' Looks for the sample data next to the program first, then one directory up.
 				sFile = GetPath() & "\polydata.txt"
@@ -838,20 +828,20 @@ Friend Class frmDesigner
 				
 		End Select
 		
-		ViewPro1.AddObject((sName), CShort(nType), eventArgs.x, eventArgs.y, nWidth, nHeight, (sContent), sSubAttrib, sAttrib, sTextAttrib)
+		ViewPro1.AddObject(sName, nType, eventArgs.x, eventArgs.y, nWidth, nHeight, sContent, sSubAttrib, sAttrib, sTextAttrib)
 		ViewPro1.UpdateDoc()
-		ViewPro1.SelectObject((sName))
+		ViewPro1.SelectObject(sName)
 	End Sub
 	
 	Private Sub ViewPro1_NewFont(ByVal eventSender As System.Object, ByVal eventArgs As AxVIEWPR32Lib._DViewProEvents_NewFontEvent) Handles ViewPro1.NewFont
 		On Error Resume Next
 		' Each font reported by the viewer is added to frmEdit's font list.
-		frmEdit.DefInstance.lstFont.Items.Add((eventArgs.fontName))
+		frmEdit.DefInstance.lstFont.Items.Add(eventArgs.fontName)
 	End Sub
 	
 	Private Sub ViewPro1_NewObject(ByVal eventSender As System.Object, ByVal eventArgs As AxVIEWPR32Lib._DViewProEvents_NewObjectEvent) Handles ViewPro1.NewObject
 		On Error Resume Next
-		Select Case (eventArgs.name)
+		Select Case eventArgs.name
 			Case "objCircle"
 				Exit Sub
 				
@@ -864,7 +854,7 @@ Friend Class frmDesigner
 	Private Sub ViewPro1_NewPicture(ByVal eventSender As System.Object, ByVal eventArgs As AxVIEWPR32Lib._DViewProEvents_NewPictureEvent) Handles ViewPro1.NewPicture
 		On Error Resume Next
 		' Loads the picture from its file only when the object has no picture handle yet.
-		If ViewPro1.GetObjectPictureHandle((eventArgs.name)) = 0 Then
+		If ViewPro1.GetObjectPictureHandle(eventArgs.name) = 0 Then
 			ViewPro1.Picture = System.Drawing.Image.FromFile(eventArgs.fileName)
 		End If
 	End Sub
@@ -897,18 +887,18 @@ Friend Class frmDesigner
 	Private Sub ViewPro1_KeyEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxVIEWPR32Lib._DViewProEvents_KeyEventEvent) Handles ViewPro1.KeyEvent
 		On Error Resume Next
 		Select Case eventArgs.keyChar
-			' Each case pairs an arrow virtual-key code with a letter code and a numeric-keypad
-			' code. Every press moves the selection 22 twips.
-			Case 37, 76, 100 ' Left Key
+			' Each case pairs an arrow key with a letter key and a numeric-keypad key. Every press
+			' moves the selection 22 twips.
+			Case System.Windows.Forms.Keys.Left, System.Windows.Forms.Keys.L, System.Windows.Forms.Keys.NumPad4
 				ViewPro1.ShiftSelectedObjects(-22, 0)
 				
-			Case 39, 82, 102 ' Right Key
+			Case System.Windows.Forms.Keys.Right, System.Windows.Forms.Keys.R, System.Windows.Forms.Keys.NumPad6
 				ViewPro1.ShiftSelectedObjects(22, 0)
 				
-			Case 38, 85, 104 ' Up Key
+			Case System.Windows.Forms.Keys.Up, System.Windows.Forms.Keys.U, System.Windows.Forms.Keys.NumPad8
 				ViewPro1.ShiftSelectedObjects(0, -22)
 				
-			Case 40, 68, 98 ' Down Key
+			Case System.Windows.Forms.Keys.Down, System.Windows.Forms.Keys.D, System.Windows.Forms.Keys.NumPad2
 				ViewPro1.ShiftSelectedObjects(0, 22)
 				
 		End Select
@@ -939,10 +929,10 @@ Friend Class frmDesigner
 							Exit Sub
 						End If
 						
-						Dim S As String
-						S = ViewPro1.GetSelectedObject()
-						If S <> "" Then
-							frmEdit.DefInstance.ObjName = S
+						Dim sName As String
+						sName = ViewPro1.GetSelectedObject()
+						If sName <> "" Then
+							frmEdit.DefInstance.ObjName = sName
 							frmEdit.DefInstance.ShowDialog()
 							frmEdit.DefInstance.Dispose()
 						End If
