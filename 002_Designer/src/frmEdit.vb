@@ -67,9 +67,9 @@ Friend Class frmEdit
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Errors are resumed; one from ModifyObject is shown and keeps the dialog open.
         On Error Resume Next
-        Dim fieldType, colorScheme As Integer
-        fieldType = 125
-        colorScheme = 48
+        Dim nModify, nReplace As Integer
+        nModify = 125
+        nReplace = 48
 
         ' A nonzero index means the name is taken. Keeping the object's own name still passes
         ' because of the second test.
@@ -79,7 +79,7 @@ Friend Class frmEdit
         End If
         ' Val reads leading digits and gives 0 for non-numeric text, so "12abc" becomes 12 and ""
         ' becomes 0.
-        vp.ModifyObject(txtName.Text, Val(txtX.Text), Val(txtY.Text), Val(txtW.Text), Val(txtH.Text), txtData.Text, txtFmt.Text, txtAttrib.Text, txtAttribAfter.Text, fieldType, colorScheme)
+        vp.ModifyObject(txtName.Text, Val(txtX.Text), Val(txtY.Text), Val(txtW.Text), Val(txtH.Text), txtData.Text, txtFmt.Text, txtAttrib.Text, txtAttribAfter.Text, nModify, nReplace)
         If Err.Number <> 0 Then
             MsgBox(Err.Description)
             Exit Sub
@@ -92,7 +92,7 @@ Friend Class frmEdit
         On Error Resume Next
 		Dim ttl As String
 		
-        gsCenterWindow((Me))
+        gsCenterWindow(Me)
 		
 		vp = frmDesigner.DefInstance.ViewPro1
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -222,25 +222,25 @@ Friend Class frmEdit
 	
     Private Sub lstFont_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFont.SelectedIndexChanged
         On Error Resume Next
-        Dim f As String
-        Dim n As String
+        Dim sFont As String
+        Dim sAttrib As String
 
-        f = VB6.GetItemString((Me.lstFont), (Me.lstFont.SelectedIndex))
+        sFont = VB6.GetItemString(Me.lstFont, Me.lstFont.SelectedIndex)
 
         'get current font and modify Attrib
-        n = Trim(txtAttrib.Text)
-        Dim t As String = vp.ParseStr(n, """", """")
+        sAttrib = Trim(txtAttrib.Text)
+        Dim sOldFont As String = vp.ParseStr(sAttrib, """", """")
         ' No quoted name is in the attributes, so a font entry is appended after a ";" separator.
         ' For example, "X=1" becomes "X=1;FontName=15;ObjectFontName=""Arial""".
-        If t = "" Then
-            If (n <> "") Then n = n & ";"
-            txtAttrib.Text = n & "FontName=15;ObjectFontName=""" & f & """"
+        If sOldFont = "" Then
+            If (sAttrib <> "") Then sAttrib = sAttrib & ";"
+            txtAttrib.Text = sAttrib & "FontName=15;ObjectFontName=""" & sFont & """"
         Else
             'replace
-            If f <> t Then
-                ' Only the quoted old name becomes the quoted f; the rest of the attributes stays.
-                n = vp.ReplaceStr(n, """" & t & """", """" & f & """")
-                txtAttrib.Text = n
+            If sFont <> sOldFont Then
+                ' Only the quoted old name is replaced; the rest of the attributes stays.
+                sAttrib = vp.ReplaceStr(sAttrib, """" & sOldFont & """", """" & sFont & """")
+                txtAttrib.Text = sAttrib
             End If
         End If
     End Sub

@@ -15,7 +15,7 @@ Friend Class frmOptions
 		
 		' Set view option form controls to client props.
 		With frmDesigner.DefInstance.ViewPro1
-			If chkGrid.CheckState = 1 Then
+			If chkGrid.CheckState = System.Windows.Forms.CheckState.Checked Then
 				frmDesigner.DefInstance.ShowGrid = 1
 			Else
 				frmDesigner.DefInstance.ShowGrid = 0
@@ -61,9 +61,9 @@ Friend Class frmOptions
 			End If
 			
 			If frmDesigner.DefInstance.ShowGrid Then
-				chkGrid.CheckState = 1
+				chkGrid.CheckState = System.Windows.Forms.CheckState.Checked
 			Else
-				chkGrid.CheckState = 0
+				chkGrid.CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 			
 			txtPageWidth.Text = CStr(.PageWidth)
